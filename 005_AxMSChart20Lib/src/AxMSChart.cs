@@ -1,0 +1,1758 @@
+namespace AxMSChart20Lib
+{
+    using System;
+    using System.ComponentModel;
+    using System.ComponentModel.Design;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    using System.Windows.Forms;
+
+    /// <summary>
+    /// Windows Forms host for the chart ActiveX control. Properties and methods forward to ocx, and
+    /// the control's events come back through the Raise methods. Most members throw
+    /// InvalidActiveXStateException until the control has been created.
+    /// </summary>
+    [ClsidAttribute("{3a2b370c-ba0a-11d1-b137-0000f8753f5d}"), DesignTimeVisible(true), DefaultEvent("ChartSelected"), DefaultProperty("ChartData")]
+    public class AxMSChart : AxHost
+    {
+		/// <summary>
+		/// Set only in AttachInterfaces. It stays null until then, or for good if the cast fails.
+		/// </summary>
+		private MSChart20Lib._DMSChart ocx;
+		private AxMSChartEventMulticaster eventMulticaster;
+		private AxHost.ConnectionPointCookie cookie;
+		/// <summary>
+		/// Holds the data source outside the control so that it survives until the control is
+		/// active.
+		/// </summary>
+		private msdatasrc.DataSource axDataSource = null;
+
+		private _DMSChartEvents_MouseUpEventHandler _DMSChartEvents_MouseUpEvent = null;
+		private _DMSChartEvents_MouseMoveEventHandler _DMSChartEvents_MouseMoveEvent = null;
+		private _DMSChartEvents_MouseDownEventHandler _DMSChartEvents_MouseDownEvent = null;
+		private _DMSChartEvents_KeyUpEventHandler _DMSChartEvents_KeyUpEvent = null;
+		private _DMSChartEvents_KeyPressEventHandler _DMSChartEvents_KeyPressEvent = null;
+		private _DMSChartEvents_KeyDownEventHandler _DMSChartEvents_KeyDownEvent = null;
+		/// <summary>
+		/// Backing field for DblClick. EventHandler1 backs ClickEvent and EventHandler2 backs
+		/// DonePainting.
+		/// </summary>
+		private System.EventHandler EventHandler = null;
+		private System.EventHandler EventHandler1 = null;
+		private System.EventHandler EventHandler2 = null;
+		private _DMSChartEvents_DataUpdatedEventHandler _DMSChartEvents_DataUpdatedEvent = null;
+		private _DMSChartEvents_TitleUpdatedEventHandler _DMSChartEvents_TitleUpdatedEvent = null;
+		private _DMSChartEvents_SeriesUpdatedEventHandler _DMSChartEvents_SeriesUpdatedEvent = null;
+		private _DMSChartEvents_PointLabelUpdatedEventHandler _DMSChartEvents_PointLabelUpdatedEvent = null;
+		private _DMSChartEvents_PointUpdatedEventHandler _DMSChartEvents_PointUpdatedEvent = null;
+		private _DMSChartEvents_PlotUpdatedEventHandler _DMSChartEvents_PlotUpdatedEvent = null;
+		private _DMSChartEvents_LegendUpdatedEventHandler _DMSChartEvents_LegendUpdatedEvent = null;
+		private _DMSChartEvents_FootnoteUpdatedEventHandler _DMSChartEvents_FootnoteUpdatedEvent = null;
+		private _DMSChartEvents_ChartUpdatedEventHandler _DMSChartEvents_ChartUpdatedEvent = null;
+		private _DMSChartEvents_AxisTitleUpdatedEventHandler _DMSChartEvents_AxisTitleUpdatedEvent = null;
+		private _DMSChartEvents_AxisLabelUpdatedEventHandler _DMSChartEvents_AxisLabelUpdatedEvent = null;
+		private _DMSChartEvents_AxisUpdatedEventHandler _DMSChartEvents_AxisUpdatedEvent = null;
+		private _DMSChartEvents_SeriesActivatedEventHandler _DMSChartEvents_SeriesActivatedEvent = null;
+		private _DMSChartEvents_PointLabelActivatedEventHandler _DMSChartEvents_PointLabelActivatedEvent = null;
+		private _DMSChartEvents_PointActivatedEventHandler _DMSChartEvents_PointActivatedEvent = null;
+		private _DMSChartEvents_AxisTitleActivatedEventHandler _DMSChartEvents_AxisTitleActivatedEvent = null;
+		private _DMSChartEvents_AxisLabelActivatedEventHandler _DMSChartEvents_AxisLabelActivatedEvent = null;
+		private _DMSChartEvents_AxisActivatedEventHandler _DMSChartEvents_AxisActivatedEvent = null;
+		private _DMSChartEvents_PlotActivatedEventHandler _DMSChartEvents_PlotActivatedEvent = null;
+		private _DMSChartEvents_LegendActivatedEventHandler _DMSChartEvents_LegendActivatedEvent = null;
+		private _DMSChartEvents_FootnoteActivatedEventHandler _DMSChartEvents_FootnoteActivatedEvent = null;
+		private _DMSChartEvents_TitleActivatedEventHandler _DMSChartEvents_TitleActivatedEvent = null;
+		private _DMSChartEvents_ChartActivatedEventHandler _DMSChartEvents_ChartActivatedEvent = null;
+		private _DMSChartEvents_SeriesSelectedEventHandler _DMSChartEvents_SeriesSelectedEvent = null;
+		private _DMSChartEvents_PointLabelSelectedEventHandler _DMSChartEvents_PointLabelSelectedEvent = null;
+		private _DMSChartEvents_PointSelectedEventHandler _DMSChartEvents_PointSelectedEvent = null;
+		private _DMSChartEvents_AxisTitleSelectedEventHandler _DMSChartEvents_AxisTitleSelectedEvent = null;
+		private _DMSChartEvents_AxisLabelSelectedEventHandler _DMSChartEvents_AxisLabelSelectedEvent = null;
+		private _DMSChartEvents_AxisSelectedEventHandler _DMSChartEvents_AxisSelectedEvent = null;
+		private _DMSChartEvents_PlotSelectedEventHandler _DMSChartEvents_PlotSelectedEvent = null;
+		private _DMSChartEvents_LegendSelectedEventHandler _DMSChartEvents_LegendSelectedEvent = null;
+		private _DMSChartEvents_FootnoteSelectedEventHandler _DMSChartEvents_FootnoteSelectedEvent = null;
+		private _DMSChartEvents_TitleSelectedEventHandler _DMSChartEvents_TitleSelectedEvent = null;
+		private _DMSChartEvents_ChartSelectedEventHandler _DMSChartEvents_ChartSelectedEvent = null;
+		private _DMSChartEvents_OLEDragDropEventHandler _DMSChartEvents_OLEDragDropEvent = null;
+		private _DMSChartEvents_OLEDragOverEventHandler _DMSChartEvents_OLEDragOverEvent = null;
+		private _DMSChartEvents_OLECompleteDragEventHandler _DMSChartEvents_OLECompleteDragEvent = null;
+		private _DMSChartEvents_OLESetDataEventHandler _DMSChartEvents_OLESetDataEvent = null;
+		private _DMSChartEvents_OLEGiveFeedbackEventHandler _DMSChartEvents_OLEGiveFeedbackEvent = null;
+		private _DMSChartEvents_OLEStartDragEventHandler _DMSChartEvents_OLEStartDragEvent = null;
+		/// <summary>
+		/// The class ID passed to the base must match the ClsidAttribute on the class, so that
+		/// AxHost creates this control.
+		/// </summary>
+		public AxMSChart() : base("3a2b370c-ba0a-11d1-b137-0000f8753f5d") 
+        {
+            // Routes AxHost's about-box request to the AboutBox method below.
+            SetAboutBoxDelegate(new AxHost.AboutBoxDelegate(AboutBox));
+        }
+
+        #region Properties
+
+				/// <summary>
+				/// Properties marked Hidden are not written into designer code. Their values live
+				/// only in the control's state.
+				/// </summary>
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(1)]
+				public virtual bool AutoIncrement {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AutoIncrement", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.AutoIncrement;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AutoIncrement", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.AutoIncrement = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(2)]
+				public virtual bool RandomFill {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RandomFill", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.RandomFill;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RandomFill", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.RandomFill = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(3)]
+				public virtual MSChart20Lib.VtChChartType chartType {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("chartType", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.chartType;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("chartType", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.chartType = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(4)]
+				public virtual short Column {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Column", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Column;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Column", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.Column = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(5)]
+				public virtual short ColumnCount {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnCount", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.ColumnCount;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnCount", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.ColumnCount = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(6)]
+				public virtual string ColumnLabel {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnLabel", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.ColumnLabel;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnLabel", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.ColumnLabel = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(7)]
+				public virtual short ColumnLabelCount {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnLabelCount", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.ColumnLabelCount;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnLabelCount", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.ColumnLabelCount = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(8)]
+				public virtual short ColumnLabelIndex {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnLabelIndex", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.ColumnLabelIndex;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ColumnLabelIndex", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.ColumnLabelIndex = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(9)]
+				public virtual string Data {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Data", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Data;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Data", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.Data = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(10)]
+				public virtual string FootnoteText {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("FootnoteText", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.FootnoteText;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("FootnoteText", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.FootnoteText = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(11)]
+				public virtual bool Repaint {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Repaint", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Repaint;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Repaint", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.Repaint = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(12)]
+				public virtual short Row {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Row", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Row;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Row", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.Row = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(13)]
+				public virtual short RowCount {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowCount", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.RowCount;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowCount", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.RowCount = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(14)]
+				public virtual string RowLabel {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowLabel", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.RowLabel;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowLabel", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.RowLabel = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(15)]
+				public virtual short RowLabelCount {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowLabelCount", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.RowLabelCount;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowLabelCount", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.RowLabelCount = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(16)]
+				public virtual short RowLabelIndex {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowLabelIndex", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.RowLabelIndex;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("RowLabelIndex", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.RowLabelIndex = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(17)]
+				public virtual short SeriesColumn {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("SeriesColumn", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.SeriesColumn;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("SeriesColumn", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.SeriesColumn = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(18)]
+				public virtual MSChart20Lib.VtChSeriesType SeriesType {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("SeriesType", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.SeriesType;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("SeriesType", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.SeriesType = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(19)]
+				public virtual bool ShowLegend {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ShowLegend", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.ShowLegend;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ShowLegend", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.ShowLegend = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(23)]
+				public virtual MSChart20Lib.VtChDrawMode DrawMode {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("DrawMode", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.DrawMode;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("DrawMode", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.DrawMode = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), BindableAttribute(true), DispId(-504)]
+				public virtual MSChart20Lib.VtBorderStyle BorderStyle {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("BorderStyle", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.BorderStyle;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("BorderStyle", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.BorderStyle = value;
+					}
+				}
+				
+				/// <summary>
+				/// Unlike the other properties, Enabled never throws when the control is missing.
+				/// It falls back to the Control base value instead.
+				/// </summary>
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), BindableAttribute(true), BrowsableAttribute(true), DispId(-514)]
+				public override bool Enabled {
+					get {
+						// The control's own value is read only once its properties are valid.
+						// Before then the base value is what the caller set.
+						if (((ocx != null) 
+									&& PropsValid())) {
+							return ocx.Enabled;
+						}
+						return base.Enabled;
+					}
+					set {
+						// The base is updated first, so the host window state holds the value even
+						// when the control is not yet created.
+						base.Enabled = value;
+						if ((ocx != null)) {
+							ocx.Enabled = value;
+						}
+					}
+				}
+				
+				/// <summary>
+				/// The window handle is exposed as an int through the COM alias. It is read-only.
+				/// </summary>
+				[ComAliasNameAttribute("System.Int32"), BrowsableAttribute(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(-515)]
+				public virtual int hWnd {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("hWnd", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.hWnd;
+					}
+				}
+				
+				/// <summary>
+				/// The returned object belongs to the control. It is valid only while the control
+				/// exists.
+				/// </summary>
+				[BrowsableAttribute(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(26)]
+				public virtual MSChart20Lib.Title Title {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Title", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Title;
+					}
+				}
+				
+				[BrowsableAttribute(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(27)]
+				public virtual MSChart20Lib.Footnote Footnote {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Footnote", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Footnote;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(28)]
+				public virtual string TitleText {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("TitleText", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.TitleText;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("TitleText", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.TitleText = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(29)]
+				public virtual bool Stacking {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Stacking", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Stacking;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Stacking", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.Stacking = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(30)]
+				public virtual MSChart20Lib.VtTextLengthType TextLengthType {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("TextLengthType", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.TextLengthType;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("TextLengthType", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.TextLengthType = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(32)]
+				public virtual bool AllowSelections {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowSelections", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.AllowSelections;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowSelections", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.AllowSelections = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(33)]
+				public virtual bool AllowSeriesSelection {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowSeriesSelection", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.AllowSeriesSelection;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowSeriesSelection", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.AllowSeriesSelection = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(34)]
+				public virtual bool AllowDynamicRotation {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowDynamicRotation", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.AllowDynamicRotation;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowDynamicRotation", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.AllowDynamicRotation = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(35)]
+				public virtual short ActiveSeriesCount {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ActiveSeriesCount", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.ActiveSeriesCount;
+					}
+				}
+				
+				[BrowsableAttribute(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(36)]
+				public virtual MSChart20Lib.Backdrop Backdrop {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Backdrop", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Backdrop;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), BrowsableAttribute(false), DispId(38)]
+				public virtual MSChart20Lib.Legend Legend {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Legend", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Legend;
+					}
+				}
+				
+				[BrowsableAttribute(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(39)]
+				public virtual MSChart20Lib.DataGrid DataGrid {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("DataGrid", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.DataGrid;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(40), BrowsableAttribute(false)]
+				public virtual MSChart20Lib.Plot Plot {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Plot", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Plot;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(43)]
+				public virtual bool AllowDithering {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowDithering", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.AllowDithering;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("AllowDithering", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.AllowDithering = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(45)]
+				public virtual bool DoSetCursor {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("DoSetCursor", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.DoSetCursor;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("DoSetCursor", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.DoSetCursor = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(47)]
+				public virtual bool Chart3d {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Chart3d", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Chart3d;
+					}
+				}
+				
+				/// <summary>
+				/// DispId 0 makes this the control's default value. The type is object because the
+				/// control accepts more than one data shape.
+				/// </summary>
+				[BrowsableAttribute(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(0)]
+				public virtual object ChartData {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ChartData", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.ChartData;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("ChartData", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.ChartData = value;
+					}
+				}
+				
+				[BrowsableAttribute(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(72)]
+				public virtual int Chart {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("Chart", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.Chart;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(74)]
+				public virtual MSChart20Lib.VtMousePointer MousePointer {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("MousePointer", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.MousePointer;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("MousePointer", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.MousePointer = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(1550)]
+				public virtual MSChart20Lib.OLEDragConstants OLEDragMode {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("OLEDragMode", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.OLEDragMode;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("OLEDragMode", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.OLEDragMode = value;
+					}
+				}
+				
+				[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(1551)]
+				public virtual MSChart20Lib.OLEDropConstants OLEDropMode {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("OLEDropMode", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.OLEDropMode;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("OLEDropMode", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.OLEDropMode = value;
+					}
+				}
+				
+				/// <summary>
+				/// The data source is cached in axDataSource, not read back from the control. The
+				/// getter never throws, even before the control exists.
+				/// </summary>
+				[DispId(71)]
+				public virtual msdatasrc.DataSource DataSource {
+					get {
+						return this.axDataSource;
+					}
+					set {
+						// The value is stored before the forwarding check. A value set too early
+						// is kept and applied later by OnInPlaceActive.
+						this.axDataSource = value;
+						// The value is forwarded only when the control exists and its properties
+						// are valid. Otherwise OnInPlaceActive delivers it later.
+						if (((this.ocx != null) 
+									&& this.PropsValid())) {
+							this.ocx.DataSource = value;
+						}
+					}
+				}
+				
+				[BindableAttribute(true), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(75)]
+				public virtual string DataMember {
+					get {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("DataMember", AxHost.ActiveXInvokeKind.PropertyGet);
+						}
+						return ocx.DataMember;
+					}
+					set {
+						if ((ocx == null)) {
+							throw new AxHost.InvalidActiveXStateException("DataMember", AxHost.ActiveXInvokeKind.PropertySet);
+						}
+						ocx.DataMember = value;
+					}
+				}
+
+        #endregion
+
+        #region Events
+
+				/// <summary>
+				/// The Event suffix keeps this from clashing with the Control event of the same
+				/// name.
+				/// </summary>
+				public event _DMSChartEvents_MouseUpEventHandler MouseUpEvent {
+					// Synchronized locks on this instance, so adds and removes from different
+					// threads do not lose handlers.
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_MouseUpEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_MouseUpEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_MouseMoveEventHandler MouseMoveEvent {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_MouseMoveEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_MouseMoveEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_MouseDownEventHandler MouseDownEvent {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_MouseDownEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_MouseDownEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_KeyUpEventHandler KeyUpEvent {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_KeyUpEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_KeyUpEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_KeyPressEventHandler KeyPressEvent {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_KeyPressEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_KeyPressEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_KeyDownEventHandler KeyDownEvent {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_KeyDownEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_KeyDownEvent -= value; }
+				}
+				
+				/// <summary>
+				/// DblClick, ClickEvent and DonePainting are stored in the generically named
+				/// EventHandler fields. Renaming one field means changing both its accessor and its
+				/// Raise method.
+				/// </summary>
+				public event System.EventHandler DblClick {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { EventHandler += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { EventHandler -= value; }
+				}
+				
+				/// <summary>
+				/// Named ClickEvent so that it does not hide Control.Click.
+				/// </summary>
+				public event System.EventHandler ClickEvent {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { EventHandler1 += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { EventHandler1 -= value; }
+				}
+				
+				public event System.EventHandler DonePainting {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { EventHandler2 += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { EventHandler2 -= value; }
+				}
+				
+				public event _DMSChartEvents_DataUpdatedEventHandler DataUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_DataUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_DataUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_TitleUpdatedEventHandler TitleUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_TitleUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_TitleUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_SeriesUpdatedEventHandler SeriesUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_SeriesUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_SeriesUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PointLabelUpdatedEventHandler PointLabelUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PointLabelUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PointLabelUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PointUpdatedEventHandler PointUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PointUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PointUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PlotUpdatedEventHandler PlotUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PlotUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PlotUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_LegendUpdatedEventHandler LegendUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_LegendUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_LegendUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_FootnoteUpdatedEventHandler FootnoteUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_FootnoteUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_FootnoteUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_ChartUpdatedEventHandler ChartUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_ChartUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_ChartUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisTitleUpdatedEventHandler AxisTitleUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisTitleUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisTitleUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisLabelUpdatedEventHandler AxisLabelUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisLabelUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisLabelUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisUpdatedEventHandler AxisUpdated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisUpdatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisUpdatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_SeriesActivatedEventHandler SeriesActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_SeriesActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_SeriesActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PointLabelActivatedEventHandler PointLabelActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PointLabelActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PointLabelActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PointActivatedEventHandler PointActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PointActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PointActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisTitleActivatedEventHandler AxisTitleActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisTitleActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisTitleActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisLabelActivatedEventHandler AxisLabelActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisLabelActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisLabelActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisActivatedEventHandler AxisActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PlotActivatedEventHandler PlotActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PlotActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PlotActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_LegendActivatedEventHandler LegendActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_LegendActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_LegendActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_FootnoteActivatedEventHandler FootnoteActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_FootnoteActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_FootnoteActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_TitleActivatedEventHandler TitleActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_TitleActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_TitleActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_ChartActivatedEventHandler ChartActivated {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_ChartActivatedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_ChartActivatedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_SeriesSelectedEventHandler SeriesSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_SeriesSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_SeriesSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PointLabelSelectedEventHandler PointLabelSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PointLabelSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PointLabelSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PointSelectedEventHandler PointSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PointSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PointSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisTitleSelectedEventHandler AxisTitleSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisTitleSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisTitleSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisLabelSelectedEventHandler AxisLabelSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisLabelSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisLabelSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_AxisSelectedEventHandler AxisSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_AxisSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_AxisSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_PlotSelectedEventHandler PlotSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_PlotSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_PlotSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_LegendSelectedEventHandler LegendSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_LegendSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_LegendSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_FootnoteSelectedEventHandler FootnoteSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_FootnoteSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_FootnoteSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_TitleSelectedEventHandler TitleSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_TitleSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_TitleSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_ChartSelectedEventHandler ChartSelected {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_ChartSelectedEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_ChartSelectedEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_OLEDragDropEventHandler OLEDragDrop {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_OLEDragDropEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_OLEDragDropEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_OLEDragOverEventHandler OLEDragOver {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_OLEDragOverEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_OLEDragOverEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_OLECompleteDragEventHandler OLECompleteDrag {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_OLECompleteDragEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_OLECompleteDragEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_OLESetDataEventHandler OLESetData {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_OLESetDataEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_OLESetDataEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_OLEGiveFeedbackEventHandler OLEGiveFeedback {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_OLEGiveFeedbackEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_OLEGiveFeedbackEvent -= value; }
+				}
+				
+				public event _DMSChartEvents_OLEStartDragEventHandler OLEStartDrag {
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					add { _DMSChartEvents_OLEStartDragEvent += value; }
+					[MethodImpl(MethodImplOptions.Synchronized)]
+					remove { _DMSChartEvents_OLEStartDragEvent -= value; }
+				}
+
+        #endregion
+
+        #region Methods
+
+				/// <summary>
+				/// Starts a drag from the control. The OLE drag events report its progress.
+				/// </summary>
+				public virtual void OLEDrag() {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("OLEDrag", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.OLEDrag();
+				}
+				
+				/// <summary>
+				/// Maps a point to the chart part under it and up to four indexes that identify it.
+				/// </summary>
+				public virtual void TwipsToChartPart(int xVal, int yVal, out short part, out short index1, out short index2, out short index3, out short index4) {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("TwipsToChartPart", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					// The out parameters must be definitely assigned before they can be passed by
+					// ref to the control. Zero is the starting value, and the control overwrites
+					// it.
+					part = 0;
+					index1 = 0;
+					index2 = 0;
+					index3 = 0;
+					index4 = 0;
+					this.ocx.TwipsToChartPart(xVal, yVal, ref part, ref index1, ref index2, ref index3, ref index4);
+				}
+				
+				/// <summary>
+				/// Returns the currently selected part in the same five-value form that SelectPart
+				/// takes.
+				/// </summary>
+				public virtual void GetSelectedPart(out short part, out short index1, out short index2, out short index3, out short index4) {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("GetSelectedPart", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					// These are zeroed for the same ref-passing reason as in TwipsToChartPart.
+					part = 0;
+					index1 = 0;
+					index2 = 0;
+					index3 = 0;
+					index4 = 0;
+					this.ocx.GetSelectedPart(ref part, ref index1, ref index2, ref index3, ref index4);
+				}
+				
+				/// <summary>
+				/// Takes the part and index values in the same form that GetSelectedPart and
+				/// TwipsToChartPart return.
+				/// </summary>
+				public virtual void SelectPart(short part, short index1, short index2, short index3, short index4) {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("SelectPart", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.SelectPart(part, index1, index2, index3, index4);
+				}
+				
+				/// <summary>
+				/// Resets the control's settings through the control. The cached DataSource here is
+				/// left unchanged.
+				/// </summary>
+				public virtual void ToDefaults() {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("ToDefaults", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.ToDefaults();
+				}
+				
+				/// <summary>
+				/// The Ctl prefix keeps this from clashing with the Layout member inherited from
+				/// Control. It calls the control's own Layout method.
+				/// </summary>
+				public virtual void CtlLayout() {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("CtlLayout", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.Layout();
+				}
+				
+				public virtual void EditCopy() {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("EditCopy", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.EditCopy();
+				}
+				
+				public virtual void EditPaste() {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("EditPaste", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.EditPaste();
+				}
+				
+				/// <summary>
+				/// The Ctl prefix keeps this from clashing with Control.Refresh. It calls the
+				/// control's own Refresh method.
+				/// </summary>
+				public virtual void CtlRefresh() {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("CtlRefresh", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.Refresh();
+				}
+				
+				/// <summary>
+				/// Registered with AxHost in the constructor, so this method also serves the host's
+				/// about-box request. It throws if the control is not created.
+				/// </summary>
+				public virtual void AboutBox() {
+					if ((this.ocx == null)) {
+						throw new AxHost.InvalidActiveXStateException("AboutBox", AxHost.ActiveXInvokeKind.MethodInvoke);
+					}
+					this.ocx.AboutBox();
+				}
+
+        #endregion
+
+        #region UpgradeHelpers
+
+        /// <summary>
+        /// Connects eventMulticaster to the control's event interface so the control's
+        /// notifications reach the Raise methods. If the connection fails, the exception is
+        /// swallowed and no events are raised.
+        /// </summary>
+        override protected void CreateSink()
+        {
+            try
+            {
+				eventMulticaster = new AxMSChartEventMulticaster(this);
+				// The cookie is kept so that DetachSink can disconnect this same connection.
+				cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(MSChart20Lib._DMSChartEvents));
+            }
+            catch(Exception)
+            {
+            }
+        }
+
+
+        /// <summary>
+        /// Disconnects the event connection made in CreateSink. Any exception is swallowed,
+        /// including the case where no cookie was ever created, so teardown always continues.
+        /// </summary>
+        override protected void DetachSink()
+        {
+            try
+            {
+                cookie.Disconnect();
+            }
+            catch(Exception)
+            {
+            }
+        }
+
+        /// <summary>
+        /// Fetches the control's interface. If the cast fails, the exception is swallowed and ocx
+        /// stays null. Every member that checks ocx then throws InvalidActiveXStateException.
+        /// </summary>
+        override protected void AttachInterfaces()
+        {
+            try
+            {
+				ocx = (MSChart20Lib._DMSChart)GetOcx();
+            }
+            catch(Exception)
+            {
+            }
+        }
+
+
+		/// <summary>
+		/// Called by eventMulticaster when the control fires the event. Handlers run on the thread
+		/// that delivers the COM callback.
+		/// </summary>
+		internal void RaiseOnMouseUpEvent(object sender, _DMSChartEvents_MouseUpEvent e)
+		{
+			// The null check skips raising when no handler is attached. The field is read twice
+			// without a lock, unlike the synchronized add and remove.
+			if((_DMSChartEvents_MouseUpEvent != null))
+			{
+				_DMSChartEvents_MouseUpEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnMouseMoveEvent(object sender, _DMSChartEvents_MouseMoveEvent e)
+		{
+			if((_DMSChartEvents_MouseMoveEvent != null))
+			{
+				_DMSChartEvents_MouseMoveEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnMouseDownEvent(object sender, _DMSChartEvents_MouseDownEvent e)
+		{
+			if((_DMSChartEvents_MouseDownEvent != null))
+			{
+				_DMSChartEvents_MouseDownEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnKeyUpEvent(object sender, _DMSChartEvents_KeyUpEvent e)
+		{
+			if((_DMSChartEvents_KeyUpEvent != null))
+			{
+				_DMSChartEvents_KeyUpEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnKeyPressEvent(object sender, _DMSChartEvents_KeyPressEvent e)
+		{
+			if((_DMSChartEvents_KeyPressEvent != null))
+			{
+				_DMSChartEvents_KeyPressEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnKeyDownEvent(object sender, _DMSChartEvents_KeyDownEvent e)
+		{
+			if((_DMSChartEvents_KeyDownEvent != null))
+			{
+				_DMSChartEvents_KeyDownEvent(sender, e);
+			}
+		}
+		
+		/// <summary>
+		/// Raised through the EventHandler field, which backs the DblClick event.
+		/// </summary>
+		internal void RaiseOnDblClick(object sender, System.EventArgs e)
+		{
+			if((EventHandler != null))
+			{
+				EventHandler(sender, e);
+			}
+		}
+		
+		/// <summary>
+		/// Raised through EventHandler1, which backs ClickEvent.
+		/// </summary>
+		internal void RaiseOnClickEvent(object sender, System.EventArgs e)
+		{
+			if((EventHandler1 != null))
+			{
+				EventHandler1(sender, e);
+			}
+		}
+		
+		/// <summary>
+		/// Raised through EventHandler2, which backs DonePainting.
+		/// </summary>
+		internal void RaiseOnDonePainting(object sender, System.EventArgs e)
+		{
+			if((EventHandler2 != null))
+			{
+				EventHandler2(sender, e);
+			}
+		}
+		
+		internal void RaiseOnDataUpdated(object sender, _DMSChartEvents_DataUpdatedEvent e)
+		{
+			if((_DMSChartEvents_DataUpdatedEvent != null))
+			{
+				_DMSChartEvents_DataUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnTitleUpdated(object sender, _DMSChartEvents_TitleUpdatedEvent e)
+		{
+			if((_DMSChartEvents_TitleUpdatedEvent != null))
+			{
+				_DMSChartEvents_TitleUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnSeriesUpdated(object sender, _DMSChartEvents_SeriesUpdatedEvent e)
+		{
+			if((_DMSChartEvents_SeriesUpdatedEvent != null))
+			{
+				_DMSChartEvents_SeriesUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPointLabelUpdated(object sender, _DMSChartEvents_PointLabelUpdatedEvent e)
+		{
+			if((_DMSChartEvents_PointLabelUpdatedEvent != null))
+			{
+				_DMSChartEvents_PointLabelUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPointUpdated(object sender, _DMSChartEvents_PointUpdatedEvent e)
+		{
+			if((_DMSChartEvents_PointUpdatedEvent != null))
+			{
+				_DMSChartEvents_PointUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPlotUpdated(object sender, _DMSChartEvents_PlotUpdatedEvent e)
+		{
+			if((_DMSChartEvents_PlotUpdatedEvent != null))
+			{
+				_DMSChartEvents_PlotUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnLegendUpdated(object sender, _DMSChartEvents_LegendUpdatedEvent e)
+		{
+			if((_DMSChartEvents_LegendUpdatedEvent != null))
+			{
+				_DMSChartEvents_LegendUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnFootnoteUpdated(object sender, _DMSChartEvents_FootnoteUpdatedEvent e)
+		{
+			if((_DMSChartEvents_FootnoteUpdatedEvent != null))
+			{
+				_DMSChartEvents_FootnoteUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnChartUpdated(object sender, _DMSChartEvents_ChartUpdatedEvent e)
+		{
+			if((_DMSChartEvents_ChartUpdatedEvent != null))
+			{
+				_DMSChartEvents_ChartUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisTitleUpdated(object sender, _DMSChartEvents_AxisTitleUpdatedEvent e)
+		{
+			if((_DMSChartEvents_AxisTitleUpdatedEvent != null))
+			{
+				_DMSChartEvents_AxisTitleUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisLabelUpdated(object sender, _DMSChartEvents_AxisLabelUpdatedEvent e)
+		{
+			if((_DMSChartEvents_AxisLabelUpdatedEvent != null))
+			{
+				_DMSChartEvents_AxisLabelUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisUpdated(object sender, _DMSChartEvents_AxisUpdatedEvent e)
+		{
+			if((_DMSChartEvents_AxisUpdatedEvent != null))
+			{
+				_DMSChartEvents_AxisUpdatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnSeriesActivated(object sender, _DMSChartEvents_SeriesActivatedEvent e)
+		{
+			if((_DMSChartEvents_SeriesActivatedEvent != null))
+			{
+				_DMSChartEvents_SeriesActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPointLabelActivated(object sender, _DMSChartEvents_PointLabelActivatedEvent e)
+		{
+			if((_DMSChartEvents_PointLabelActivatedEvent != null))
+			{
+				_DMSChartEvents_PointLabelActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPointActivated(object sender, _DMSChartEvents_PointActivatedEvent e)
+		{
+			if((_DMSChartEvents_PointActivatedEvent != null))
+			{
+				_DMSChartEvents_PointActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisTitleActivated(object sender, _DMSChartEvents_AxisTitleActivatedEvent e)
+		{
+			if((_DMSChartEvents_AxisTitleActivatedEvent != null))
+			{
+				_DMSChartEvents_AxisTitleActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisLabelActivated(object sender, _DMSChartEvents_AxisLabelActivatedEvent e)
+		{
+			if((_DMSChartEvents_AxisLabelActivatedEvent != null))
+			{
+				_DMSChartEvents_AxisLabelActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisActivated(object sender, _DMSChartEvents_AxisActivatedEvent e)
+		{
+			if((_DMSChartEvents_AxisActivatedEvent != null))
+			{
+				_DMSChartEvents_AxisActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPlotActivated(object sender, _DMSChartEvents_PlotActivatedEvent e)
+		{
+			if((_DMSChartEvents_PlotActivatedEvent != null))
+			{
+				_DMSChartEvents_PlotActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnLegendActivated(object sender, _DMSChartEvents_LegendActivatedEvent e)
+		{
+			if((_DMSChartEvents_LegendActivatedEvent != null))
+			{
+				_DMSChartEvents_LegendActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnFootnoteActivated(object sender, _DMSChartEvents_FootnoteActivatedEvent e)
+		{
+			if((_DMSChartEvents_FootnoteActivatedEvent != null))
+			{
+				_DMSChartEvents_FootnoteActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnTitleActivated(object sender, _DMSChartEvents_TitleActivatedEvent e)
+		{
+			if((_DMSChartEvents_TitleActivatedEvent != null))
+			{
+				_DMSChartEvents_TitleActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnChartActivated(object sender, _DMSChartEvents_ChartActivatedEvent e)
+		{
+			if((_DMSChartEvents_ChartActivatedEvent != null))
+			{
+				_DMSChartEvents_ChartActivatedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnSeriesSelected(object sender, _DMSChartEvents_SeriesSelectedEvent e)
+		{
+			if((_DMSChartEvents_SeriesSelectedEvent != null))
+			{
+				_DMSChartEvents_SeriesSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPointLabelSelected(object sender, _DMSChartEvents_PointLabelSelectedEvent e)
+		{
+			if((_DMSChartEvents_PointLabelSelectedEvent != null))
+			{
+				_DMSChartEvents_PointLabelSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPointSelected(object sender, _DMSChartEvents_PointSelectedEvent e)
+		{
+			if((_DMSChartEvents_PointSelectedEvent != null))
+			{
+				_DMSChartEvents_PointSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisTitleSelected(object sender, _DMSChartEvents_AxisTitleSelectedEvent e)
+		{
+			if((_DMSChartEvents_AxisTitleSelectedEvent != null))
+			{
+				_DMSChartEvents_AxisTitleSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisLabelSelected(object sender, _DMSChartEvents_AxisLabelSelectedEvent e)
+		{
+			if((_DMSChartEvents_AxisLabelSelectedEvent != null))
+			{
+				_DMSChartEvents_AxisLabelSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnAxisSelected(object sender, _DMSChartEvents_AxisSelectedEvent e)
+		{
+			if((_DMSChartEvents_AxisSelectedEvent != null))
+			{
+				_DMSChartEvents_AxisSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnPlotSelected(object sender, _DMSChartEvents_PlotSelectedEvent e)
+		{
+			if((_DMSChartEvents_PlotSelectedEvent != null))
+			{
+				_DMSChartEvents_PlotSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnLegendSelected(object sender, _DMSChartEvents_LegendSelectedEvent e)
+		{
+			if((_DMSChartEvents_LegendSelectedEvent != null))
+			{
+				_DMSChartEvents_LegendSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnFootnoteSelected(object sender, _DMSChartEvents_FootnoteSelectedEvent e)
+		{
+			if((_DMSChartEvents_FootnoteSelectedEvent != null))
+			{
+				_DMSChartEvents_FootnoteSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnTitleSelected(object sender, _DMSChartEvents_TitleSelectedEvent e)
+		{
+			if((_DMSChartEvents_TitleSelectedEvent != null))
+			{
+				_DMSChartEvents_TitleSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnChartSelected(object sender, _DMSChartEvents_ChartSelectedEvent e)
+		{
+			if((_DMSChartEvents_ChartSelectedEvent != null))
+			{
+				_DMSChartEvents_ChartSelectedEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnOLEDragDrop(object sender, _DMSChartEvents_OLEDragDropEvent e)
+		{
+			if((_DMSChartEvents_OLEDragDropEvent != null))
+			{
+				_DMSChartEvents_OLEDragDropEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnOLEDragOver(object sender, _DMSChartEvents_OLEDragOverEvent e)
+		{
+			if((_DMSChartEvents_OLEDragOverEvent != null))
+			{
+				_DMSChartEvents_OLEDragOverEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnOLECompleteDrag(object sender, _DMSChartEvents_OLECompleteDragEvent e)
+		{
+			if((_DMSChartEvents_OLECompleteDragEvent != null))
+			{
+				_DMSChartEvents_OLECompleteDragEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnOLESetData(object sender, _DMSChartEvents_OLESetDataEvent e)
+		{
+			if((_DMSChartEvents_OLESetDataEvent != null))
+			{
+				_DMSChartEvents_OLESetDataEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnOLEGiveFeedback(object sender, _DMSChartEvents_OLEGiveFeedbackEvent e)
+		{
+			if((_DMSChartEvents_OLEGiveFeedbackEvent != null))
+			{
+				_DMSChartEvents_OLEGiveFeedbackEvent(sender, e);
+			}
+		}
+		
+		internal void RaiseOnOLEStartDrag(object sender, _DMSChartEvents_OLEStartDragEvent e)
+		{
+			if((_DMSChartEvents_OLEStartDragEvent != null))
+			{
+				_DMSChartEvents_OLEStartDragEvent(sender, e);
+			}
+		}
+
+        #endregion
+		
+		/// <summary>
+		/// Reapplies the data source cached by the DataSource setter once the control is in place.
+		/// A value assigned before the control existed is forwarded here, after the base activation
+		/// has run.
+		/// </summary>
+		protected override void OnInPlaceActive()
+		{
+			base.OnInPlaceActive();
+			// A null cache is skipped, so a data source that was never set is not pushed to the
+			// control as null.
+			if (axDataSource != null)
+				ocx.DataSource = axDataSource;
+		}
+	}
+
+}

@@ -1,0 +1,73 @@
+Imports System.Drawing
+Imports System.Drawing.Design
+Imports System.ComponentModel
+
+''' <summary>
+''' Paints the chosen index's image from the provider's list next to the ImageIndex value in the
+''' property grid.
+''' </summary>
+Class TimIconEditor
+    Inherits UITypeEditor
+
+    Dim imageEditor As UITypeEditor
+    Dim il As System.Windows.Forms.ImageList
+
+    Public Sub New()
+        ' The stock Image editor does the actual painting; this class only maps an index to an
+        ' image.
+        imageEditor = CType(TypeDescriptor.GetEditor(GetType(Image), _
+          GetType(UITypeEditor)), _
+          UITypeEditor)
+    End Sub
+
+    Private Sub FindImageList(ByVal context As ITypeDescriptorContext)
+        'autodiscovery for associated ImageList
+        Dim thisControl As System.ComponentModel.Component
+        ' The first MenuIconProvider in the designer container supplies the list; any others
+        ' are ignored.
+        For Each thisControl In context.Container.Components
+            Dim theProvider As MenuIconProvider = TryCast(thisControl, MenuIconProvider)
+            If Not theProvider Is Nothing Then
+                il = theProvider.IconImageList
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Public Overloads Overrides Function GetPaintValueSupported( _
+      ByVal context As System.ComponentModel.ITypeDescriptorContext) As Boolean
+
+        Return imageEditor.GetPaintValueSupported(context)
+    End Function
+
+    Public Overloads Overrides Sub PaintValue( _
+      ByVal e As System.Drawing.Design.PaintValueEventArgs)
+        ' il is only set once GetEditStyle has run, so until then nothing is painted.
+        If il Is Nothing Then Exit Sub
+
+        If il.Images.Count = 0 Then Exit Sub
+
+        If Not imageEditor Is Nothing And TypeOf e.Value Is Integer Then
+            Dim index As Integer = CInt(e.Value)
+            ' Indexes outside 0 to Count - 1, including the default -1, paint nothing.
+            If index >= 0 And index <= (il.Images.Count - 1) Then
+                imageEditor.PaintValue( _
+                  New PaintValueEventArgs( _
+                    e.Context, _
+                    il.Images(index), _
+                    e.Graphics, _
+                    e.Bounds))
+            End If
+        End If
+    End Sub
+
+    Public Overloads Overrides Function GetEditStyle( _
+      ByVal context As System.ComponentModel.ITypeDescriptorContext) _
+      As System.Drawing.Design.UITypeEditorEditStyle
+
+        ' Finding the list here is what later lets PaintValue show icons.
+        FindImageList(context)
+        Return imageEditor.GetEditStyle(context)
+    End Function
+
+End Class
