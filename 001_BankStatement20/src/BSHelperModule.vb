@@ -7,7 +7,7 @@ Public Module BSHelperModule
 
     'Opens a connection to Bankstatement.mdb in the installed folder
     Public Function openConnection() As OdbcConnection
-        Dim conn As New OdbcConnection("Driver=SQLite3;Database=" & G_sInstalledPath & "\Bankstatement.mdb")
+        Dim conn As New OdbcConnection("Driver=SQLite3;Database=" & System.IO.Path.Combine(G_sInstalledPath, "Bankstatement.mdb"))
         conn.Open()
         Return conn
     End Function

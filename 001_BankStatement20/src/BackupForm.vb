@@ -39,6 +39,15 @@ Public Class BackupForm
 
     End Sub
 
+    ' Joined by AddHandler in New, so it has no Handles clause.
+    Private Sub buttAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        m_sBackupPath = textPath.Text
+        m_bSuccess = True
+        Me.Hide()
+
+    End Sub
+
     Private Sub buttBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttBrowse.Click
 
         With browseDialog

@@ -13,6 +13,99 @@ Partial Public Class MainForm
 #Region " Windows Form Designer generated code "
 #End Region
 #Region "toolbar click"
+    ' Each button does what its menu item does; toolTrans's drop-down items have their own handlers
+    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
+        Select Case True
+            Case e.Button Is toolNew : mnuFileNew.PerformClick()
+            Case e.Button Is toolOpen : mnuFileOpen.PerformClick()
+            Case e.Button Is toolSave : mnuFileSave.PerformClick()
+            Case e.Button Is toolPrint : mnuFilePrint.PerformClick()
+            Case e.Button Is toolExplorer : mnuViewExplorer.PerformClick()
+            Case e.Button Is toolNotes : mnuViewNotes.PerformClick()
+            Case e.Button Is toolFind : mnuToolFind.PerformClick()
+            Case e.Button Is toolFont : mnuEditFont.PerformClick()
+            Case e.Button Is toolEdit : mnuEditEdit.PerformClick()
+            Case e.Button Is toolUndo : mnuEditUndo.PerformClick()
+            Case e.Button Is toolRedo : mnuEditRedo.PerformClick()
+            Case e.Button Is toolDelete : mnuEditDelete.PerformClick()
+            Case e.Button Is toolTrans : mnuTransDebit.PerformClick()
+            Case e.Button Is toolDown : mnuEditMoveDown.PerformClick()
+            Case e.Button Is toolUp : mnuEditMoveUp.PerformClick()
+            Case e.Button Is toolCalculator : mnuToolCalculator.PerformClick()
+            Case e.Button Is toolCalendar : mnuToolCalendar.PerformClick()
+            Case e.Button Is toolGraph : mnuToolChart.PerformClick()
+            Case e.Button Is toolFilter : mnuToolFilter.PerformClick()
+            Case e.Button Is toolUser : mnuToolUser.PerformClick()
+            Case e.Button Is toolHelp : mnuHelpContents.PerformClick()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The menu items and toolbar buttons that act on an account window are enabled only while
+    ''' one is active.
+    ''' </summary>
+    Private Sub enableAcctItems()
+        Dim bEnable As Boolean = Not activeAcctFrm Is Nothing
+        Dim mnuItem As MenuItem
+        For Each mnuItem In mnuEdit.MenuItems
+            mnuItem.Enabled = bEnable
+        Next
+        For Each mnuItem In mnuTrans.MenuItems
+            mnuItem.Enabled = bEnable
+        Next
+        For Each mnuItem In New MenuItem() {mnuFileSave, mnuFilePrint, mnuViewPref, mnuToolFind, mnuToolFilter, mnuToolChart, mnuToolDescEdit}
+            mnuItem.Enabled = bEnable
+        Next
+        Dim toolButt As ToolBarButton
+        For Each toolButt In New ToolBarButton() {toolSave, toolPrint, toolFind, toolFont, toolEdit, toolUndo, toolRedo, toolDelete, toolTrans, toolDown, toolUp, toolGraph, toolFilter}
+            toolButt.Enabled = bEnable
+        Next
+    End Sub
+
+    ' Enables the Edit items for the active window: a selection (not the opening balance for
+    ' delete and moves), something to undo or redo
+    Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Click
+        Dim trans As Transaction = Nothing
+        Dim nLast As Integer
+        enableAcctItems()
+        If activeAcctFrm Is Nothing Then Exit Sub
+        trans = activeAcctFrm.SelectedTransaction
+        nLast = activeAcctFrm.TransactionList.size - 1
+        mnuEditUndo.Enabled = activeAcctFrm.CanUndo
+        mnuEditRedo.Enabled = activeAcctFrm.CanRedo
+        mnuEditEdit.Enabled = Not trans Is Nothing
+        mnuEditDelete.Enabled = Not trans Is Nothing AndAlso trans.TransactionListIndex > 0
+        mnuEditMoveUp.Enabled = Not trans Is Nothing AndAlso trans.TransactionListIndex > 1
+        mnuEditMoveDown.Enabled = mnuEditDelete.Enabled AndAlso trans.TransactionListIndex < nLast
+    End Sub
+
+    Private Sub mnuEditEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditEdit.Click
+        Dim trans As Transaction = activeAcctFrm.SelectedTransaction
+        If trans Is Nothing Then Exit Sub
+        activeAcctFrm.addTransaction(trans.TransactionType, trans, True, False, trans.TransactionListIndex)
+    End Sub
+
+    Private Sub mnuEditRedo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditRedo.Click
+        activeAcctFrm.redo()
+    End Sub
+
+    Private Sub mnuToolFind_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuToolFind.Click
+        activeAcctFrm.findTrans()
+    End Sub
+
+    ' Sets the account's font and colour as PrefForm's font button does
+    Private Sub mnuEditFont_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditFont.Click
+        Dim fontDia As New FontDialog
+        fontDia.ShowColor = True
+        With activeAcctFrm.UserObject
+            fontDia.Font = .AccountFont
+            fontDia.Color = .AccountColor
+            fontDia.ShowDialog()
+            .AccountFont = fontDia.Font
+            .AccountColor = fontDia.Color
+        End With
+        activeAcctFrm.populateList()
+    End Sub
 #End Region
 
 End Class

@@ -181,6 +181,8 @@ Partial Public Class MainForm
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' No account window is open yet
+        enableAcctItems()
     End Sub
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)

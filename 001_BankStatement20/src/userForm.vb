@@ -222,6 +222,7 @@ Public Class UserForm
                 Exit Sub
             End If
 
+            dr.Read()
             pwd = dr(0)
             dr.Close()
 
@@ -280,6 +281,8 @@ Public Class UserForm
         Next
 
         m_bSuccess = True
+        ' Under Mono a dialog ended by Hide alone leaves the main window disabled.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
