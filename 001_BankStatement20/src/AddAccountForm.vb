@@ -50,10 +50,9 @@ Public Class AddAccountForm
 
         m_bSuccess = True
 
-        ' Hidden rather than closed so the caller can still read the entered values. Under Mono
-        ' a dialog ended by Hide alone leaves the main window disabled; a DialogResult does not.
-        Me.DialogResult = DialogResult.OK
-        Me.Hide()
+        ' Closing a modal dialog leaves it undisposed, so the caller can still read the entered
+        ' values. (Under Mono a dialog that is only hidden leaves the main window disabled.)
+        Me.Close()
     End Sub
 
     Private Function validInput() As Boolean
@@ -82,6 +81,6 @@ Public Class AddAccountForm
     Private Sub buttCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCancel.Click
         m_bSuccess = False
 
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -34,8 +34,9 @@ Public Class BackupForm
     Private Sub buttCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCancel.Click
 
         m_bSuccess = False
-        ' Hides rather than closes, so the caller can still read Successful and BackupPath.
-        Me.Hide()
+        ' Closing a modal dialog leaves it undisposed, so the caller can still read Successful and
+        ' BackupPath. (Under Mono a dialog that is only hidden leaves the main window disabled.)
+        Me.Close()
 
     End Sub
 
@@ -44,7 +45,7 @@ Public Class BackupForm
 
         m_sBackupPath = textPath.Text
         m_bSuccess = True
-        Me.Hide()
+        Me.Close()
 
     End Sub
 

@@ -63,8 +63,8 @@ Partial Public Class MainForm
     End Sub
 
     ' Enables the Edit items for the active window: a selection (not the opening balance for
-    ' delete and moves), something to undo or redo
-    Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Click
+    ' delete and moves), something to undo or redo. Mono opens the menu with Popup, not Click.
+    Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Click, mnuEdit.Popup
         Dim trans As Transaction = Nothing
         Dim nLast As Integer
         enableAcctItems()

@@ -287,8 +287,7 @@ Partial Public Class MainForm
         For intCtr = acctFrmList.size - 1 To 0 Step -1
             frm = CType(acctFrmList.getData(intCtr), AccountForm)
             If frm.AccountID = intID And (bOwner Or frm.UserName.ToUpper = strUserName.ToUpper) Then
-                acctFrmList.remove(frm)
-                If frm Is activeAcctFrm Then ActiveAccountForm = Nothing
+                accountFormClosed(frm)
                 frm.Dispose()
             End If
         Next

@@ -174,7 +174,7 @@ Public Class PrefForm
 		' Callers should check Successful rather than read OptionValue after Cancel.
 		m_nOption = 0
 		m_bSuccess = False
-		Me.Hide()
+		Me.Close()
 	End Sub
 	
 	Private Sub buttAccept_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles buttAccept.Click
@@ -205,7 +205,7 @@ Public Class PrefForm
 			m_dateCompare = CDate(Date.Today.Subtract(TimeSpan.FromDays(CDbl(textDays.Text))).ToShortDateString())
 		End If
 		m_bSuccess = True
-		Me.Hide()
+		Me.Close()
 	End Sub
 	
 	Private Sub buttFont_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles buttFont.Click

@@ -29,7 +29,7 @@ Public Class RegisterForm
 
     Private Sub buttClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttClose.Click
         m_bSuccess = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub text1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles text1.TextChanged
@@ -82,7 +82,7 @@ Public Class RegisterForm
         If validInput() = False Then Return
         MsgBox("Thank you for purchasing Bank Statement 2.0, Enjoy!", MsgBoxStyle.OkOnly, "Registration Complete")
         m_bSuccess = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
 End Class

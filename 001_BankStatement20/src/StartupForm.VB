@@ -26,12 +26,12 @@ Public Class StartupForm
 
     Private Sub buttAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttAccept.Click
         m_bSuccess = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub buttCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCancel.Click
         m_bSuccess = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
 End Class

@@ -248,7 +248,7 @@ Public Class TransForm
 
     Private Sub buttCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCancel.Click
         m_bSuccess = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub buttAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttAccept.Click
@@ -283,9 +283,9 @@ Public Class TransForm
             m_addedTrans.add(newTrans)
         End If
         m_bSuccess = True
-        ' The form is hidden rather than closed, so the caller can still read TransactionList and
-        ' Successful.
-        Me.Hide()
+        ' Closing a modal dialog leaves it undisposed, so the caller can still read TransactionList
+        ' and Successful. (Under Mono a dialog that is only hidden leaves the main window disabled.)
+        Me.Close()
     End Sub
 
     Private Sub buttDesc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttDesc.Click

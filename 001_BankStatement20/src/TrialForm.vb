@@ -27,12 +27,12 @@ Public Class TrialForm
 
     Private Sub buttOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttOK.Click
         m_bSuccess = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub buttCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCancel.Click
         m_bSuccess = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
 End Class

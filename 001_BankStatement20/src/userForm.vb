@@ -228,7 +228,7 @@ Public Class UserForm
 
             sSQL = "INSERT INTO ID ([UserName], [password], [TableID], [AcctName], [Child], [BeginBal]) VALUES ('" & sqlText(user) & "', '" & sqlText(pwd) & "', " & m_nTableID & ", '" & sqlText(m_sAcctNme) & " (shared by " & sqlText(m_sUserNme) & ")', 1, " & m_dBal & ")"
             If Not nonQuery(sSQL) Then
-                Me.Hide()
+                Me.Close()
                 Exit Sub
             End If
         Next
@@ -243,7 +243,7 @@ Public Class UserForm
 
             sSQL = "INSERT INTO ID ([UserName], [password], [TableID], [AcctName], [Child], [BeginBal]) VALUES ('" & sqlText(user) & "', '" & sqlText(pwd) & "', " & m_nTableID & ", '" & sqlText(m_sAcctNme) & " (shared by " & sqlText(m_sUserNme) & ")', 1, " & m_dBal & ")"
             If Not nonQuery(sSQL) Then
-                Me.Hide()
+                Me.Close()
                 Exit Sub
             End If
 
@@ -263,7 +263,7 @@ Public Class UserForm
             user = m_RemoveUserList.getData(i)
             sSQL = "DELETE FROM ID WHERE [TableID] = " & m_nTableID & " AND [UserName] = '" & sqlText(user) & "'"
             If Not nonQuery(sSQL) Then
-                Me.Hide()
+                Me.Close()
                 Exit Sub
             End If
 
@@ -281,9 +281,8 @@ Public Class UserForm
         Next
 
         m_bSuccess = True
-        ' Under Mono a dialog ended by Hide alone leaves the main window disabled.
-        Me.DialogResult = DialogResult.OK
-        Me.Hide()
+        ' (Under Mono a dialog that is only hidden leaves the main window disabled.)
+        Me.Close()
     End Sub
 
     Private Class NewUserObject

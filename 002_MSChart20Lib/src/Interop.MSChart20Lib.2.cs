@@ -433,7 +433,7 @@ namespace MSChart20Lib
     [GuidAttribute("E9E0750B-BA0A-11D1-B137-0000F8753F5D")]
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [ComImportAttribute()]
-    public class LabelsClass : IVcLabels, Labels, System.Collections.IEnumerable
+    public partial class LabelsClass : IVcLabels, Labels, System.Collections.IEnumerable
     {
         /// <summary>
         /// The class repeats the enumerator mapping so that foreach over the class type also uses
@@ -456,7 +456,7 @@ namespace MSChart20Lib
     [GuidAttribute("E9E074E9-BA0A-11D1-B137-0000F8753F5D")]
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [ComImportAttribute()]
-    public class LegendClass : IVcLegend, Legend
+    public partial class LegendClass : IVcLegend, Legend
     {
         /// <summary>
         /// PreserveSig has to match the interface declaration; otherwise the class and the
@@ -526,7 +526,7 @@ namespace MSChart20Lib
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [ComImportAttribute()]
     [ComSourceInterfacesAttribute("MSChart20Lib._DMSChartEvents\0\0")]
-    public class MSChartClass : _DMSChart, MSChart, _DMSChartEvents_Event
+    public partial class MSChartClass : _DMSChart, MSChart, _DMSChartEvents_Event
     {
         /// <summary>
         /// DispId -552 is the standard AboutBox id, and TypeLibFunc 64 hides it.

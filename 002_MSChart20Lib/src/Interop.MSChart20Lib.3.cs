@@ -11,7 +11,7 @@ namespace MSChart20Lib
 	/// the control's type library; changing one calls a different member.
 	/// </summary>
 	[ComImport, Guid("E9E07512-BA0A-11D1-B137-0000F8753F5D"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None)]
-	public class SeriesClass: IVcSeries, Series
+	public partial class SeriesClass: IVcSeries, Series
 	{
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(16)]
 		public virtual extern void Select();
@@ -26,7 +26,7 @@ namespace MSChart20Lib
 
 	}
 	[ComImport, Guid("E9E07514-BA0A-11D1-B137-0000F8753F5D"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None)]
-	public class SeriesCollectionClass: IVcSeriesCollection, SeriesCollection, IEnumerable
+	public partial class SeriesCollectionClass: IVcSeriesCollection, SeriesCollection, IEnumerable
 	{
 
 		/// <summary>
@@ -50,7 +50,7 @@ namespace MSChart20Lib
 
 	}
 	[ComImport, Guid("E9E074E5-BA0A-11D1-B137-0000F8753F5D"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), DefaultMember("_Text")]
-	public class TitleClass: IVcTitle, Title
+	public partial class TitleClass: IVcTitle, Title
 	{
 		/// <summary>
 		/// PreserveSig means a failing result from the control is not turned into an exception

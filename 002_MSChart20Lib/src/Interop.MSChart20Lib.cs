@@ -226,7 +226,7 @@ namespace MSChart20Lib {
     [Guid("E9E0750F-BA0A-11D1-B137-0000F8753F5D")]
     [ClassInterface(ClassInterfaceType.None)]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
-    public class DataPointClass : IVcDataPoint, DataPoint {
+    public partial class DataPointClass : IVcDataPoint, DataPoint {
         
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(7)]
@@ -245,7 +245,7 @@ namespace MSChart20Lib {
     [ClassInterface(ClassInterfaceType.None)]
     [DefaultMember("_Text")]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
-    public class DataPointLabelClass : IVcDataPointLabel, DataPointLabel {
+    public partial class DataPointLabelClass : IVcDataPointLabel, DataPointLabel {
         
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(13)]
@@ -263,7 +263,7 @@ namespace MSChart20Lib {
     [Guid("E9E07510-BA0A-11D1-B137-0000F8753F5D")]
     [ClassInterface(ClassInterfaceType.None)]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
-    public class DataPointsClass : IVcDataPoints, DataPoints, System.Collections.IEnumerable {
+    public partial class DataPointsClass : IVcDataPoints, DataPoints, System.Collections.IEnumerable {
         
         /// <summary>
         /// DispId -4 is the COM new-enum member and is marked restricted; the custom marshaler

@@ -155,7 +155,7 @@ namespace MSChart20Lib {
     [System.Runtime.InteropServices.GuidAttribute("3A2B370A-BA0A-11D1-B137-0000F8753F5D")]
     [System.Reflection.DefaultMemberAttribute("ChartData")]
     [System.Runtime.InteropServices.ComImportAttribute()]
-    public interface _DMSChart {
+    public partial interface _DMSChart {
         
         /// <summary>
         /// DispId -552 is the standard AboutBox ID, and TypeLibFunc 64 hides the method from object
@@ -454,11 +454,9 @@ namespace MSChart20Lib {
     /// ComVisible false keeps these handler delegates out of COM export; they exist only for
     /// managed event wiring. Their parameters must mirror the matching interface event exactly.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DMSChartEvents_AxisActivatedEventHandler([System.Runtime.InteropServices.In] ref short axisID, [System.Runtime.InteropServices.In] ref short AxisIndex, [System.Runtime.InteropServices.In] ref short MouseFlags, out short Cancel);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DMSChartEvents_AxisLabelActivatedEventHandler([System.Runtime.InteropServices.In] ref short axisID, [System.Runtime.InteropServices.In] ref short AxisIndex, [System.Runtime.InteropServices.In] ref short labelSetIndex, [System.Runtime.InteropServices.In] ref short LabelIndex, [System.Runtime.InteropServices.In] ref short MouseFlags, out short Cancel);
 }

@@ -2166,10 +2166,11 @@ namespace MSChart20Lib {
       m_ConnectionPointContainer = (UCOMIConnectionPointContainer) container; 
     } 
     /// <summary>
-    /// Calls Finalize directly, then tells the runtime not to call it again for this object.
+    /// Calls Finalize (through reflection, since C# refuses a direct call), then tells the runtime
+    /// not to call it again for this object.
     /// </summary>
     public void Dispose() { 
-      Finalize(); 
+      typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null); 
       GC.SuppressFinalize(this); 
     }
   } 

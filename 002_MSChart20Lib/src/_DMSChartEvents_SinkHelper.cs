@@ -279,46 +279,50 @@ namespace MSChart20Lib
 		/// Activated and Selected methods share one shape: leading ref arguments the handler may
 		/// read and change, then one trailing argument that goes out to the handler.
 		/// </summary>
-		public void SeriesActivated(ref short a, ref short b, ref short c)
+		public void SeriesActivated(ref short a, ref short b, out short c)
 		{
 			if (m_SeriesActivatedDelegate != null)
 			{
-				// The delegate takes the last argument as out, not ref, so a handler must assign
-				// it. Whatever the handler writes replaces the incoming value, which the handler
-				// never sees. The same applies to every Activated and Selected method below.
+				// The last argument is out, as in the event interface and the delegate, so a
+				// handler must assign it; with no handler it goes back as 0, which lets the chart
+				// go ahead. The same applies to every Activated and Selected method below.
 				m_SeriesActivatedDelegate(ref a, ref b, out c);
 				return;
 			}
+			c = 0;
 		}
 
-		public void PointLabelActivated(ref short a, ref short b, ref short c, ref short d)
+		public void PointLabelActivated(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_PointLabelActivatedDelegate != null)
 			{
 				m_PointLabelActivatedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void PointActivated(ref short a, ref short b, ref short c, ref short d)
+		public void PointActivated(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_PointActivatedDelegate != null)
 			{
 				m_PointActivatedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void AxisTitleActivated(ref short a, ref short b, ref short c, ref short d)
+		public void AxisTitleActivated(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_AxisTitleActivatedDelegate != null)
 			{
 				m_AxisTitleActivatedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void AxisLabelActivated(ref short a, ref short b, ref short c, ref short d, ref short e, ref short f)
+		public void AxisLabelActivated(ref short a, ref short b, ref short c, ref short d, ref short e, out short f)
 		{
 			if (m_AxisLabelActivatedDelegate != null)
 			{
@@ -327,18 +331,20 @@ namespace MSChart20Lib
 				m_AxisLabelActivatedDelegate(ref a, ref b, ref c, ref d, ref e, out f);
 				return;
 			}
+			f = 0;
 		}
 
-		public void AxisActivated(ref short a, ref short b, ref short c, ref short d)
+		public void AxisActivated(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_AxisActivatedDelegate != null)
 			{
 				m_AxisActivatedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void PlotActivated(ref short a, ref short b)
+		public void PlotActivated(ref short a, out short b)
 		{
 			if (m_PlotActivatedDelegate != null)
 			{
@@ -347,141 +353,157 @@ namespace MSChart20Lib
 				m_PlotActivatedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void LegendActivated(ref short a, ref short b)
+		public void LegendActivated(ref short a, out short b)
 		{
 			if (m_LegendActivatedDelegate != null)
 			{
 				m_LegendActivatedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void FootnoteActivated(ref short a, ref short b)
+		public void FootnoteActivated(ref short a, out short b)
 		{
 			if (m_FootnoteActivatedDelegate != null)
 			{
 				m_FootnoteActivatedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void TitleActivated(ref short a, ref short b)
+		public void TitleActivated(ref short a, out short b)
 		{
 			if (m_TitleActivatedDelegate != null)
 			{
 				m_TitleActivatedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void ChartActivated(ref short a, ref short b)
+		public void ChartActivated(ref short a, out short b)
 		{
 			if (m_ChartActivatedDelegate != null)
 			{
 				m_ChartActivatedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void SeriesSelected(ref short a, ref short b, ref short c)
+		public void SeriesSelected(ref short a, ref short b, out short c)
 		{
 			if (m_SeriesSelectedDelegate != null)
 			{
 				m_SeriesSelectedDelegate(ref a, ref b, out c);
 				return;
 			}
+			c = 0;
 		}
 
-		public void PointLabelSelected(ref short a, ref short b, ref short c, ref short d)
+		public void PointLabelSelected(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_PointLabelSelectedDelegate != null)
 			{
 				m_PointLabelSelectedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void PointSelected(ref short a, ref short b, ref short c, ref short d)
+		public void PointSelected(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_PointSelectedDelegate != null)
 			{
 				m_PointSelectedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void AxisTitleSelected(ref short a, ref short b, ref short c, ref short d)
+		public void AxisTitleSelected(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_AxisTitleSelectedDelegate != null)
 			{
 				m_AxisTitleSelectedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void AxisLabelSelected(ref short a, ref short b, ref short c, ref short d, ref short e, ref short f)
+		public void AxisLabelSelected(ref short a, ref short b, ref short c, ref short d, ref short e, out short f)
 		{
 			if (m_AxisLabelSelectedDelegate != null)
 			{
 				m_AxisLabelSelectedDelegate(ref a, ref b, ref c, ref d, ref e, out f);
 				return;
 			}
+			f = 0;
 		}
 
-		public void AxisSelected(ref short a, ref short b, ref short c, ref short d)
+		public void AxisSelected(ref short a, ref short b, ref short c, out short d)
 		{
 			if (m_AxisSelectedDelegate != null)
 			{
 				m_AxisSelectedDelegate(ref a, ref b, ref c, out d);
 				return;
 			}
+			d = 0;
 		}
 
-		public void PlotSelected(ref short a, ref short b)
+		public void PlotSelected(ref short a, out short b)
 		{
 			if (m_PlotSelectedDelegate != null)
 			{
 				m_PlotSelectedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void LegendSelected(ref short a, ref short b)
+		public void LegendSelected(ref short a, out short b)
 		{
 			if (m_LegendSelectedDelegate != null)
 			{
 				m_LegendSelectedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void FootnoteSelected(ref short a, ref short b)
+		public void FootnoteSelected(ref short a, out short b)
 		{
 			if (m_FootnoteSelectedDelegate != null)
 			{
 				m_FootnoteSelectedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void TitleSelected(ref short a, ref short b)
+		public void TitleSelected(ref short a, out short b)
 		{
 			if (m_TitleSelectedDelegate != null)
 			{
 				m_TitleSelectedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
-		public void ChartSelected(ref short a, ref short b)
+		public void ChartSelected(ref short a, out short b)
 		{
 			if (m_ChartSelectedDelegate != null)
 			{
 				m_ChartSelectedDelegate(ref a, out b);
 				return;
 			}
+			b = 0;
 		}
 
 		/// <summary>

@@ -88,6 +88,9 @@ namespace AxMSChart20Lib
         {
             // Routes AxHost's about-box request to the AboutBox method below.
             SetAboutBoxDelegate(new AxHost.AboutBoxDelegate(AboutBox));
+            // Mono's AxHost never calls AttachInterfaces, so it is called here, once, as the
+            // control is made.
+            AttachInterfaces();
         }
 
         #region Properties
@@ -1180,15 +1183,13 @@ namespace AxMSChart20Lib
 					if ((this.ocx == null)) {
 						throw new AxHost.InvalidActiveXStateException("TwipsToChartPart", AxHost.ActiveXInvokeKind.MethodInvoke);
 					}
-					// The out parameters must be definitely assigned before they can be passed by
-					// ref to the control. Zero is the starting value, and the control overwrites
-					// it.
+					// Zero is the starting value, and the control overwrites it.
 					part = 0;
 					index1 = 0;
 					index2 = 0;
 					index3 = 0;
 					index4 = 0;
-					this.ocx.TwipsToChartPart(xVal, yVal, ref part, ref index1, ref index2, ref index3, ref index4);
+					this.ocx.TwipsToChartPart(xVal, yVal, out part, out index1, out index2, out index3, out index4);
 				}
 				
 				/// <summary>
@@ -1199,13 +1200,13 @@ namespace AxMSChart20Lib
 					if ((this.ocx == null)) {
 						throw new AxHost.InvalidActiveXStateException("GetSelectedPart", AxHost.ActiveXInvokeKind.MethodInvoke);
 					}
-					// These are zeroed for the same ref-passing reason as in TwipsToChartPart.
+					// These start at zero as in TwipsToChartPart.
 					part = 0;
 					index1 = 0;
 					index2 = 0;
 					index3 = 0;
 					index4 = 0;
-					this.ocx.GetSelectedPart(ref part, ref index1, ref index2, ref index3, ref index4);
+					this.ocx.GetSelectedPart(out part, out index1, out index2, out index3, out index4);
 				}
 				
 				/// <summary>
@@ -1315,6 +1316,14 @@ namespace AxMSChart20Lib
             }
         }
 
+        // Mono's AxHost.CreateHandle throws NotSupportedException off Windows; a control that
+        // AxHost did not make (the stand-in) has no window of its own.
+        override protected void CreateHandle()
+        {
+            if (GetOcx() != null)
+                base.CreateHandle();
+        }
+
         /// <summary>
         /// Fetches the control's interface. If the cast fails, the exception is swallowed and ocx
         /// stays null. Every member that checks ocx then throws InvalidActiveXStateException.
@@ -1323,7 +1332,9 @@ namespace AxMSChart20Lib
         {
             try
             {
-				ocx = (MSChart20Lib._DMSChart)GetOcx();
+				// Where AxHost made no control (Mono: GetOcx() gives nothing), the control is made
+				// by its ProgId; under Mono that finds the chart's stand-in beside this assembly.
+				ocx = (MSChart20Lib._DMSChart)(GetOcx() ?? Microsoft.VisualBasic.Interaction.CreateObject("MSChart20Lib.MSChart.2"));
             }
             catch(Exception)
             {

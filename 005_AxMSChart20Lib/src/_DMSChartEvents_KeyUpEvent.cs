@@ -1,0 +1,15 @@
+namespace AxMSChart20Lib {
+	/// <summary>
+	/// Arguments of the chart's KeyUp event; keyCode goes back to the control after the handlers have
+	/// run.
+	/// </summary>
+	public class _DMSChartEvents_KeyUpEvent {
+		public short keyCode;
+		public short shift;
+
+		public _DMSChartEvents_KeyUpEvent(short keyCode, short shift) {
+			this.keyCode = keyCode;
+			this.shift = shift;
+		}
+	}
+}
