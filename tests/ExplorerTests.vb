@@ -61,20 +61,25 @@ Public Class ExplorerTests
         Dim tree As TreeView = CType(TestDb.Find(f, "TreeBox"), TreeView)
         Dim node As TreeNode = findNode(tree, path)
         Dim cm As ContextMenu = GetType(MainForm).GetProperty("rClickMnuTree", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f, Nothing)
-        ' Runs inside the menu's own message loop (Mono's ContextMenu.Show): closes it, then clicks.
+        ' Closes the menu from inside its own message loop (Mono's ContextMenu.Show), then clicks
+        ' the item once that loop has ended, as a click on the item does.
         f.BeginInvoke(New MethodInvoker(Sub()
                                             GetType(ContextMenu).GetMethod("Hide", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cm, Nothing)
-                                            For Each item As MenuItem In cm.MenuItems
-                                                If item.Text.Replace(" ...", "") = strItem Then
-                                                    If Not item.Enabled Then Throw New InvalidOperationException(strItem & " is disabled")
-                                                    item.PerformClick()
-                                                    Exit Sub
-                                                End If
-                                            Next
-                                            Throw New ArgumentException("No menu item " & strItem)
+                                            f.BeginInvoke(New MethodInvoker(Sub() clickItem(cm, strItem)))
                                         End Sub))
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tree, _
             New Object() {New MouseEventArgs(MouseButtons.Right, 1, node.Bounds.X + 2, node.Bounds.Y + 2, 0)})
+    End Sub
+
+    Private Sub clickItem(ByVal cm As ContextMenu, ByVal strItem As String)
+        For Each item As MenuItem In cm.MenuItems
+            If item.Text.Replace(" ...", "") = strItem Then
+                If Not item.Enabled Then Throw New InvalidOperationException(strItem & " is disabled")
+                item.PerformClick()
+                Exit Sub
+            End If
+        Next
+        Throw New ArgumentException("No menu item " & strItem)
     End Sub
 
     Private Function findNode(ByVal tree As TreeView, ByVal path() As String) As TreeNode

@@ -169,6 +169,7 @@ Public Module TestDb
         Private m_started() As Boolean
         Private m_done() As Boolean
         Private m_main As Form
+        Private m_closing As Form
         Private m_begin As Date = Now
 
         Public Sub New(ByVal steps() As FormStep)
@@ -181,6 +182,15 @@ Public Module TestDb
         End Sub
 
         Public Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+            ' An exception leaving a tick would stop the timer for good under Mono.
+            Try
+                step()
+            Catch eXc As Exception
+                If Failure Is Nothing Then Failure = eXc
+            End Try
+        End Sub
+
+        Private Sub step()
             Dim forms(Application.OpenForms.Count - 1) As Form
             For i As Integer = 0 To forms.Length - 1
                 forms(i) = Application.OpenForms(i)
@@ -197,9 +207,22 @@ Public Module TestDb
                 Failure = New TimeoutException("Timed out waiting for " & IIf(Index < m_steps.Length, m_steps(Math.Min(Index, m_steps.Length - 1)).Name, "the end"))
             End If
             If Not Failure Is Nothing Then
-                ' Closes what is open, newest first, until the program ends.
+                ' Closes what is open, newest first, until the program ends. A window's Close
+                ' runs from the message loop, as it may ask a question that a later tick answers.
                 For i As Integer = forms.Length - 1 To 0 Step -1
-                    If forms(i).Visible Then forms(i).Close() : Exit Sub
+                    Dim f As Form = forms(i)
+                    If f.Visible AndAlso Not f Is m_closing Then
+                        If f.Modal Then
+                            f.Close()
+                        Else
+                            m_closing = f
+                            f.BeginInvoke(New MethodInvoker(Sub()
+                                                                 f.Close()
+                                                                 m_closing = Nothing
+                                                             End Sub))
+                        End If
+                        Exit Sub
+                    End If
                 Next
                 Exit Sub
             End If

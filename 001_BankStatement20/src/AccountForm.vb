@@ -384,7 +384,7 @@ Public Class AccountForm
     ''' description, notes, check number or amount holds the text asked for.
     ''' </summary>
     Public Sub findTrans()
-        Dim strFind As String = InputBox("Find the next transaction whose description, notes, check number or amount holds:", "Search", m_sFind)
+        Dim strFind As String = InputBox("Text to search for:", "Search", m_sFind)
         Dim i As Integer, nStart As Integer = -1, trans As Transaction
         If Len(strFind) = 0 Then Exit Sub
         m_sFind = strFind

@@ -70,14 +70,17 @@ Public Class ChartDescForm
 	'************************************************
 	'   Sub:        closeWizardForm
 	'   Purpose:    Keeps the direction and the
-	'               location, then hides the form
-	'               so that it can be shown again.
+	'               location, then ends the dialog.
+	'               The form is not disposed, so it
+	'               can be shown again.
 	'************************************************
 	Private Sub closeWizardForm(ByVal eDirection As Globals.WizDirection)
 		m_eDirection = eDirection
 		m_nLeft = Me.Left
 		m_nTop = Me.Top
-		Me.Hide()
+		' Ended by DialogResult rather than Hide: under Mono a dialog ended by Hide leaves the
+		' other windows disabled.
+		Me.DialogResult = System.Windows.Forms.DialogResult.OK
 	End Sub
 	
 	Private Sub buttPrev_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles buttPrev.Click
