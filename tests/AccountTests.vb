@@ -376,6 +376,10 @@ Public Class AccountTests
         Assert.Equal(2, New clsUser("alice").ATMDescriptions.size)
     End Sub
 
+    Private Function saveButton(ByVal f As Form) As ToolBarButton
+        Return CType(TestDb.Find(f, "ToolBar1"), ToolBar).Buttons(2)
+    End Function
+
     <Fact>
     Public Sub AccountItemsWorkOnlyWhileAnAccountWindowIsOpen()
         makeAccount()
@@ -384,16 +388,16 @@ Public Class AccountTests
         TestDb.Run(TestDb.CancelTrial(), _
                    TestDb.OnMain(Sub(f)
                                      main = f
-                                     bBefore = TestDb.FindMenu(f, "File", "Save").Enabled Or TestDb.FindMenu(f, "Transaction", "Debit").Enabled
+                                     bBefore = TestDb.FindMenu(f, "File", "Save").Enabled Or TestDb.FindMenu(f, "Transaction", "Debit").Enabled Or saveButton(f).Enabled
                                      TestDb.FindMenu(f, "File", "Open").PerformClick()
                                  End Sub), _
                    openAcct()(1), _
                    onAcct(Sub(a)
-                              bOpen = TestDb.FindMenu(main, "File", "Save").Enabled And TestDb.FindMenu(main, "Transaction", "Debit").Enabled
+                              bOpen = TestDb.FindMenu(main, "File", "Save").Enabled And TestDb.FindMenu(main, "Transaction", "Debit").Enabled And saveButton(main).Enabled
                               a.Close()
                           End Sub), _
                    TestDb.OnMain(Sub(f)
-                                     bAfter = TestDb.FindMenu(f, "File", "Save").Enabled Or TestDb.FindMenu(f, "Edit", "Undo").Enabled
+                                     bAfter = TestDb.FindMenu(f, "File", "Save").Enabled Or TestDb.FindMenu(f, "Edit", "Undo").Enabled Or saveButton(f).Enabled
                                      f.Close()
                                  End Sub))
         Assert.False(bBefore)

@@ -78,7 +78,7 @@ Public Module TestDb
         Return New FormStep(GetType(T).Name, Function(f) TypeOf f Is T AndAlso Not TypeOf f Is MainForm, Sub(f) act(CType(f, T)), False)
     End Function
 
-    ''' <summary>The main window, once it is shown (its Load has ended).</summary>
+    ''' <summary>The main window, once it shows with no dialog open (its Load has ended).</summary>
     Public Function OnMain(ByVal act As Action(Of MainForm)) As FormStep
         Return New FormStep("MainForm", Function(f) TypeOf f Is MainForm AndAlso s_run.MainShown, Sub(f) act(CType(f, MainForm)), False)
     End Function
@@ -168,7 +168,6 @@ Public Module TestDb
         Private m_forms() As Form
         Private m_started() As Boolean
         Private m_done() As Boolean
-        Private m_main As Form
         Private m_closing As Form
         Private m_begin As Date = Now
 
@@ -184,23 +183,24 @@ Public Module TestDb
         Public Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
             ' An exception leaving a tick would stop the timer for good under Mono.
             Try
-                step()
+                advance()
             Catch eXc As Exception
                 If Failure Is Nothing Then Failure = eXc
             End Try
         End Sub
 
-        Private Sub step()
+        Private Sub advance()
             Dim forms(Application.OpenForms.Count - 1) As Form
             For i As Integer = 0 To forms.Length - 1
                 forms(i) = Application.OpenForms(i)
             Next
+            ' The main window is up once it shows with no dialog open: its Load has ended.
+            Dim bDialog As Boolean = False
             For Each f As Form In forms
-                If TypeOf f Is MainForm AndAlso Not f Is m_main Then
-                    m_main = f
-                    ' Mono raises Shown also for a main form closed in its Load.
-                    AddHandler f.Shown, Sub(o, ev) MainShown = Not CType(o, Form).IsDisposed
-                End If
+                If f.Visible AndAlso f.Modal Then bDialog = True
+            Next
+            For Each f As Form In forms
+                If TypeOf f Is MainForm AndAlso f.Visible AndAlso Not f.IsDisposed AndAlso Not bDialog Then MainShown = True
             Next
 
             If Failure Is Nothing AndAlso Now.Subtract(m_begin).TotalSeconds > 30 Then

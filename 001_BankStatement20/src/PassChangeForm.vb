@@ -42,6 +42,8 @@ Public Class PassChangeForm
         End If
         sSQL = "UPDATE ID SET [password] = '" & Replace(textPasswd.Text, "'", "''") & "'WHERE [UserName] = '" & Replace(m_sUser, "'", "''") & "'"
         If nonQuery(sSQL) Then MsgBox("Password successfully changed.", MsgBoxStyle.Exclamation, "Successful")
+        ' (Under Mono a dialog disposed without a DialogResult leaves the main window disabled.)
+        Me.DialogResult = DialogResult.OK
         Me.Dispose()
     End Sub
 End Class
