@@ -85,26 +85,38 @@ Public Class StartTests
     <Fact>
     Public Sub QueriesWithRowsWithoutRowsAndWithBadSql()
         TestDb.Make()
-        Assert.True(nonQuery("INSERT INTO ID ([UserName], [password], [TableID], [AcctName], [Child], [BeginBal]) VALUES (?, ?, ?, ?, ?, ?)", "Ann", "pw", 1, "Cash", 0, 12.5))
-
-        ' User names compare without regard to case.
-        Dim dtrReader As Odbc.OdbcDataReader = readQuery("SELECT [BeginBal] FROM ID WHERE [UserName] = ?", "ANN")
-        Assert.False(noReader(dtrReader))
-        dtrReader.Read()
-        Assert.Equal(12.5, dtrReader(0))
-        dtrReader.Close()
-
-        dtrReader = readQuery("SELECT * FROM ID WHERE [UserName] = ?", "Bob")
-        Assert.True(noReader(dtrReader))
-        Assert.True(dtrReader.IsClosed)
-        Assert.True(noReader(Nothing))
-
+        Dim bInserted As Boolean, bRows As Boolean, objBal As Object = Nothing
+        Dim bNoRows As Boolean, bClosed As Boolean, bNothing As Boolean
         Dim objBad As Object = "not run", bBad As Boolean = True
-        TestDb.RunWith(Sub()
-                           objBad = readQuery("SELECT * FROM NoSuchTable")
-                           bBad = nonQuery("UPDATE NoSuchTable SET [x] = 1")
-                       End Sub, _
-                       TestDb.Answer("Error", "OK"), TestDb.Answer("Error", "OK"))
+        TestDb.Run( _
+            TestDb.CancelTrial(), _
+            TestDb.OnMain(Sub(f)
+                              bInserted = nonQuery("INSERT INTO ID ([UserName], [password], [TableID], [AcctName], [Child], [BeginBal]) VALUES (?, ?, ?, ?, ?, ?)", "Ann", "pw", 1, "Cash", 0, 12.5)
+                              ' User names compare without regard to case.
+                              Dim dtrReader As Odbc.OdbcDataReader = readQuery("SELECT [BeginBal] FROM ID WHERE [UserName] = ?", "ANN")
+                              bRows = Not noReader(dtrReader)
+                              dtrReader.Read()
+                              objBal = dtrReader(0)
+                              dtrReader.Close()
+
+                              dtrReader = readQuery("SELECT * FROM ID WHERE [UserName] = ?", "Bob")
+                              bNoRows = noReader(dtrReader)
+                              bClosed = dtrReader.IsClosed
+                              bNothing = noReader(Nothing)
+
+                              objBad = readQuery("SELECT * FROM NoSuchTable")
+                              bBad = nonQuery("UPDATE NoSuchTable SET [x] = 1")
+                          End Sub), _
+            TestDb.Answer("Error", "OK"), _
+            TestDb.Answer("Error", "OK"), _
+            TestDb.OnMain(Sub(f) f.Close()))
+
+        Assert.True(bInserted)
+        Assert.True(bRows)
+        Assert.Equal(12.5, objBal)
+        Assert.True(bNoRows)
+        Assert.True(bClosed)
+        Assert.True(bNothing)
         Assert.Null(objBad)
         Assert.False(bBad)
     End Sub
