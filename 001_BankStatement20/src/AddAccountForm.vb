@@ -78,6 +78,14 @@ Public Class AddAccountForm
         Return True
     End Function
 
+    Private Sub AddAccountForm_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        ' Under Mono a message box shown over this dialog stays owned by it, and the collector's
+        ' Dispose of a form whose owner is gone ends the program.
+        For Each frm As Form In Me.OwnedForms
+            frm.Owner = Nothing
+        Next
+    End Sub
+
     Private Sub buttCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCancel.Click
         m_bSuccess = False
 
