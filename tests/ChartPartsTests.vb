@@ -33,6 +33,24 @@ Public Class AxMSChartTests
             Assert.Equal("Amount ($)", chart.Plot.Axis(VtChAxisId.VtChAxisIdY).AxisTitle.Text)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Mono's AxHost handles neither focus nor mnemonics: the chart takes no focus, and an Alt+key
+    ''' on its form passes it by.
+    ''' </summary>
+    <Fact>
+    Public Sub ChartTakesNoFocusAndAltKeysPassIt()
+        Using frm As New Form
+            Dim chart As New AxMSChart20Lib.AxMSChart
+            frm.Controls.Add(chart)
+            frm.Show()
+            Application.DoEvents()
+
+            Assert.False(frm.SelectNextControl(Nothing, True, True, True, True))
+            Dim altF As Message = Message.Create(frm.Handle, &H106, New IntPtr(AscW("f"c)), IntPtr.Zero) ' WM_SYSCHAR
+            Assert.False(frm.PreProcessMessage(altF))
+        End Using
+    End Sub
 End Class
 
 ''' <summary>

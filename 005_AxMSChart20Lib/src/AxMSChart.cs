@@ -3,6 +3,8 @@ namespace AxMSChart20Lib
     using System;
     using System.ComponentModel;
     using System.ComponentModel.Design;
+    using System.Reflection;
+    using System.Reflection.Emit;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
     using System.Windows.Forms;
@@ -91,6 +93,10 @@ namespace AxMSChart20Lib
             // Mono's AxHost never calls AttachInterfaces, so it is called here, once, as the
             // control is made.
             AttachInterfaces();
+            // Off Windows, Mono's AxHost can't take the focus (its focus and key handling throw
+            // NotImplementedException), so the chart takes none.
+            if (!onWindows)
+                SetStyle(ControlStyles.Selectable, false);
         }
 
         #region Properties
@@ -1316,12 +1322,47 @@ namespace AxMSChart20Lib
             }
         }
 
-        // Mono's AxHost.CreateHandle throws NotSupportedException off Windows; a control that
-        // AxHost did not make (the stand-in) has no window of its own.
+        // Mono's AxHost makes windows, and handles focus and mnemonics, only on Windows.
+        private static readonly bool onWindows = Environment.OSVersion.Platform == PlatformID.Win32NT;
+
+        // Off Windows, Mono's AxHost.CreateHandle throws NotSupportedException: the chart gets a
+        // plain Control window instead, through Control.CreateHandle called directly, which C#
+        // can't write past an override.
+        private static readonly Action<Control> controlCreateHandle = ControlCreateHandle();
+
+        private static Action<Control> ControlCreateHandle()
+        {
+            DynamicMethod method = new DynamicMethod("CreateHandle", null, new Type[] { typeof(Control) }, typeof(AxMSChart), true);
+            ILGenerator il = method.GetILGenerator();
+            il.Emit(OpCodes.Ldarg_0);
+            il.Emit(OpCodes.Call, typeof(Control).GetMethod("CreateHandle", BindingFlags.Instance | BindingFlags.NonPublic));
+            il.Emit(OpCodes.Ret);
+            return (Action<Control>)method.CreateDelegate(typeof(Action<Control>));
+        }
+
         override protected void CreateHandle()
         {
-            if (GetOcx() != null)
+            if (onWindows)
                 base.CreateHandle();
+            else
+                controlCreateHandle(this);
+        }
+
+        // Off Windows, Mono's AxHost.ProcessMnemonic throws NotImplementedException (on any
+        // Alt+key in the form): the chart has no mnemonics there.
+        override protected bool ProcessMnemonic(char charCode)
+        {
+            return onWindows && base.ProcessMnemonic(charCode);
+        }
+
+        // Off Windows, Mono's AxHost hands every message straight to DefWndProc, which paints
+        // nothing: the chart's window is cleared to its BackColor when it is to be painted.
+        override protected void WndProc(ref Message m)
+        {
+            if (!onWindows && m.Msg == 0x000F) // WM_PAINT
+                using (System.Drawing.Graphics g = CreateGraphics())
+                    g.Clear(BackColor);
+            base.WndProc(ref m);
         }
 
         /// <summary>
