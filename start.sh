@@ -7,10 +7,10 @@ cd "$(dirname "$0")"
 root=$(pwd)
 proj=001_BankStatement20/src/BankStatement20.vbproj
 if [ -n "$ARTIFACTS" ]; then
-    dotnet build "$proj" -v q -nologo --artifacts-path "$ARTIFACTS"
+    dotnet build "$proj" -v q -nologo -clp:ErrorsOnly --artifacts-path "$ARTIFACTS"
     out="$ARTIFACTS/bin/BankStatement20/debug"
 else
-    dotnet build "$proj" -v q -nologo
+    dotnet build "$proj" -v q -nologo -clp:ErrorsOnly
     out=001_BankStatement20/src/bin/Debug/net48
 fi
 001_BankStatement20/setup.sh "$out"
