@@ -13,11 +13,6 @@ Public Class ChartDataForm
 		InitializeComponent()
 	End Sub
 	
-	'local variable(s) to hold property value(s)
-	Private m_eDirection As Globals.WizDirection
-	Private m_nLeft As Integer
-	Private m_nTop As Integer
-	
 	''' <summary>
 	''' 0 all transactions, 1 only those from FromDate to ToDate.
 	''' </summary>
@@ -65,40 +60,6 @@ Public Class ChartDataForm
 		End Get
 	End Property
 	
-	Public ReadOnly Property WizardDirection() As Globals.WizDirection
-		Get
-			WizardDirection = m_eDirection
-		End Get
-	End Property
-	
-	Public ReadOnly Property LeftLocation() As Integer
-		Get
-			LeftLocation = m_nLeft
-		End Get
-	End Property
-	
-	Public ReadOnly Property TopLocation() As Integer
-		Get
-			TopLocation = m_nTop
-		End Get
-	End Property
-	
-	'************************************************
-	'   Sub:        closeWizardForm
-	'   Purpose:    Keeps the direction and the
-	'               location, then ends the dialog.
-	'               The form is not disposed, so it
-	'               can be shown again.
-	'************************************************
-	Private Sub closeWizardForm(ByVal eDirection As Globals.WizDirection)
-		m_eDirection = eDirection
-		m_nLeft = Me.Left
-		m_nTop = Me.Top
-		' Ended by DialogResult rather than Hide: under Mono a dialog ended by Hide leaves the
-		' other windows disabled.
-		Me.DialogResult = System.Windows.Forms.DialogResult.OK
-	End Sub
-	
 	Private Sub buttPrev_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles buttPrev.Click
 		closeWizardForm(Globals.WizDirection.ePrev)
 	End Sub
@@ -119,10 +80,5 @@ Public Class ChartDataForm
 	Private Sub optCredDeb_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optCredDeb.CheckedChanged
 		' The credit and debit chart always holds the deposits.
 		chkDeposits.Enabled = Not optCredDeb.Checked
-	End Sub
-	
-	Private Sub ChartDataForm_VisibleChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.VisibleChanged
-		' Each showing starts as Cancel, so closing the window from its title bar ends the wizard.
-		If Me.Visible Then m_eDirection = Globals.WizDirection.eCancel
 	End Sub
 End Class

@@ -1,5 +1,5 @@
 Partial Class ChartDescForm
-	Inherits System.Windows.Forms.Form
+	Inherits ChartWizardForm
 
 	'Form overrides dispose to clean up the component list.
 	Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)

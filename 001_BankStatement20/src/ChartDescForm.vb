@@ -15,9 +15,6 @@ Public Class ChartDescForm
 	
 	'local variable(s) to hold property value(s)
 	Private m_NoShowList As New LinkedList
-	Private m_eDirection As Globals.WizDirection
-	Private m_nLeft As Integer
-	Private m_nTop As Integer
 	
 	''' <summary>
 	''' The descriptions the user left out of the chart, as of the last Next.
@@ -25,24 +22,6 @@ Public Class ChartDescForm
 	Public ReadOnly Property NoShowList() As LinkedList
 		Get
 			NoShowList = m_NoShowList
-		End Get
-	End Property
-	
-	Public ReadOnly Property WizardDirection() As Globals.WizDirection
-		Get
-			WizardDirection = m_eDirection
-		End Get
-	End Property
-	
-	Public ReadOnly Property LeftLocation() As Integer
-		Get
-			LeftLocation = m_nLeft
-		End Get
-	End Property
-	
-	Public ReadOnly Property TopLocation() As Integer
-		Get
-			TopLocation = m_nTop
 		End Get
 	End Property
 	
@@ -67,22 +46,6 @@ Public Class ChartDescForm
 		End With
 	End Sub
 	
-	'************************************************
-	'   Sub:        closeWizardForm
-	'   Purpose:    Keeps the direction and the
-	'               location, then ends the dialog.
-	'               The form is not disposed, so it
-	'               can be shown again.
-	'************************************************
-	Private Sub closeWizardForm(ByVal eDirection As Globals.WizDirection)
-		m_eDirection = eDirection
-		m_nLeft = Me.Left
-		m_nTop = Me.Top
-		' Ended by DialogResult rather than Hide: under Mono a dialog ended by Hide leaves the
-		' other windows disabled.
-		Me.DialogResult = System.Windows.Forms.DialogResult.OK
-	End Sub
-	
 	Private Sub buttPrev_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles buttPrev.Click
 		closeWizardForm(Globals.WizDirection.ePrev)
 	End Sub
@@ -99,10 +62,5 @@ Public Class ChartDescForm
 	
 	Private Sub buttCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles buttCancel.Click
 		closeWizardForm(Globals.WizDirection.eCancel)
-	End Sub
-	
-	Private Sub ChartDescForm_VisibleChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.VisibleChanged
-		' Each showing starts as Cancel, so closing the window from its title bar ends the wizard.
-		If Me.Visible Then m_eDirection = Globals.WizDirection.eCancel
 	End Sub
 End Class

@@ -259,11 +259,7 @@ Partial Public Class MainForm
         If MsgBox("Remove the account " & strAcctName & "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Remove Account") <> MsgBoxResult.Yes Then Exit Sub
 
         If Not m_loggedInUsers.contains(strUserName.ToUpper) Then
-            Dim frmLogin As New LoginForm
-            frmLogin.init(Me, strUserName, strAcctName, False)
-            frmLogin.cboAcct.Enabled = False
-            frmLogin.ShowDialog()
-            If Not frmLogin.Successful Then : Exit Sub : End If
+            If Not openAcct(strUserName, strAcctName, False).Successful Then : Exit Sub : End If
         End If
 
         Dim dtrReader As Odbc.OdbcDataReader = readQuery("SELECT [TableID], [Child] FROM ID WHERE [UserName] = ? AND [AcctName] = ?", strUserName, strAcctName)

@@ -1189,12 +1189,6 @@ namespace AxMSChart20Lib
 					if ((this.ocx == null)) {
 						throw new AxHost.InvalidActiveXStateException("TwipsToChartPart", AxHost.ActiveXInvokeKind.MethodInvoke);
 					}
-					// Zero is the starting value, and the control overwrites it.
-					part = 0;
-					index1 = 0;
-					index2 = 0;
-					index3 = 0;
-					index4 = 0;
 					this.ocx.TwipsToChartPart(xVal, yVal, out part, out index1, out index2, out index3, out index4);
 				}
 				
@@ -1206,12 +1200,6 @@ namespace AxMSChart20Lib
 					if ((this.ocx == null)) {
 						throw new AxHost.InvalidActiveXStateException("GetSelectedPart", AxHost.ActiveXInvokeKind.MethodInvoke);
 					}
-					// These start at zero as in TwipsToChartPart.
-					part = 0;
-					index1 = 0;
-					index2 = 0;
-					index3 = 0;
-					index4 = 0;
 					this.ocx.GetSelectedPart(out part, out index1, out index2, out index3, out index4);
 				}
 				
