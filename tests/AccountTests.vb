@@ -329,7 +329,7 @@ Public Class AccountTests
 
     <Fact>
     Public Sub FilterListsTheMatchesWithTheirTotal()
-        makeAccount("4|Debit||Grocery store|25|Cleared", "3|Debit||Groceries|15.5|Pending", "2|Deposit||Pay|50|Pending", "1|ATM||Grocery cash|20|Pending")
+        makeAccount("4|Debit||Grocery store|25|Cleared", "3|Debit||Groceries|15.5|Pending", "2|Deposit||Pay|50|Pending", "1|ATM||Grocery cash|20|Pending", "5|Withdrawal|||5|Pending")
         Dim sDebits As String = "", sPending As String = ""
         run(onAcct(Sub(a) menu(a, "Tools", "Filter")), _
             TestDb.OnForm(Of FilterForm)(Sub(f)
@@ -345,8 +345,8 @@ Public Class AccountTests
                                              f.MdiParent.Close()
                                          End Sub))
         Assert.Equal("2 2 transaction(s)   Total: -40.50", sDebits)
-        ' Deposits add, the others take away
-        Assert.Equal("3 3 transaction(s)   Total: 14.50", sPending)
+        ' Deposits add, the others take away; no text matches an empty description too
+        Assert.Equal("4 4 transaction(s)   Total: 9.50", sPending)
     End Sub
 
     <Fact>

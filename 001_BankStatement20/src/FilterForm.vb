@@ -31,7 +31,7 @@ Public Class FilterForm
                 trans = .getTransaction(i)
                 If (cboType.SelectedIndex = 0 Or typeToString(trans.TransactionType) = cboType.Text) _
                    And (cboStatus.SelectedIndex = 0 Or statusToString(trans.Status) = cboStatus.Text) _
-                   And InStr(trans.Description, textDesc.Text, CompareMethod.Text) > 0 Then
+                   And (Len(textDesc.Text) = 0 Or InStr(trans.Description, textDesc.Text, CompareMethod.Text) > 0) Then
                     item = lstTrans.Items.Add(trans.TransactionDate.ToShortDateString)
                     item.SubItems.Add(typeToString(trans.TransactionType))
                     item.SubItems.Add(trans.CheckNumber)
