@@ -135,34 +135,31 @@ Public Class AccountTests
         Assert.Equal("Beginning Balance 100.00, Groceries 75.00, Cash 65.00, Pay 115.00", s)
     End Sub
 
+    ''' <summary>Presses the keys in the account window's list, as a user does.</summary>
+    Private Sub press(ByVal a As Form, ByVal keys As Keys)
+        Dim lst As Control = TestDb.Find(a, "lstTrans")
+        Dim msg As Message = Message.Create(lst.Handle, &H100, New IntPtr(keys And Keys.KeyCode), IntPtr.Zero)
+        GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lst, New Object() {msg, keys})
+    End Sub
+
     <Fact>
-    Public Sub DeleteIsUndoneAndRedoneAndTheEditMenuFollows()
+    Public Sub DeleteIsUndoneAndRedoneByTheirKeys()
         makeAccount("2|Debit||Groceries|25|None", "1|Deposit||Pay|50|None")
         Dim s As New List(Of String)
-        Dim bUndo, bRedo, bRedo2, bMoveUp As Boolean
         run(onAcct(Sub(a)
+                       ' The Edit menu opened with nothing to undo leaves the keys working later
+                       menu(a, "Edit")
                        menu(selectRow(a, 1), "Edit", "Delete")
                        s.Add(statement(a))
-                       menu(a, "Edit")
-                       bUndo = TestDb.FindMenu(a.MdiParent, "Edit", "Undo").Enabled
-                       bRedo = TestDb.FindMenu(a.MdiParent, "Edit", "Redo").Enabled
-                       menu(a, "Edit", "Undo")
+                       press(a, Keys.Control Or Keys.Z)
                        s.Add(statement(a))
-                       menu(a, "Edit")
-                       bRedo2 = TestDb.FindMenu(a.MdiParent, "Edit", "Redo").Enabled
-                       ' Undo selects Groceries again, the first after the opening balance
-                       bMoveUp = TestDb.FindMenu(a.MdiParent, "Edit", "Move Up").Enabled
-                       menu(a, "Edit", "Redo")
+                       press(a, Keys.Control Or Keys.Y)
                        s.Add(statement(a))
                    End Sub), _
             quit())
         Assert.Equal(New String() {"Beginning Balance 100.00, Pay 150.00", _
                                    "Beginning Balance 100.00, Groceries 75.00, Pay 125.00", _
                                    "Beginning Balance 100.00, Pay 150.00"}, s.ToArray)
-        Assert.True(bUndo)
-        Assert.False(bRedo)
-        Assert.True(bRedo2)
-        Assert.False(bMoveUp)
     End Sub
 
     <Fact>
@@ -285,8 +282,8 @@ Public Class AccountTests
         run(steps.ToArray)
         Assert.Equal(New String() {"d300 d100 d45 d20 d3", "d20 d3", "d45 d20 d3", "d100 d45 d20 d3", "d45 d20", "d3"}, shown.ToArray)
         ' The last option chosen is kept in alice's settings
-        Assert.Equal(5, New clsUser("alice").ViewOption)
-        Assert.Equal(10, New clsUser("alice").NumDays)
+        Assert.Equal(5, aliceSettings().ViewOption)
+        Assert.Equal(10, aliceSettings().NumDays)
     End Sub
 
     ''' <summary>Answers the search box with the text.</summary>
@@ -327,8 +324,24 @@ Public Class AccountTests
         Assert.Equal(New Integer() {2, 3, 1, 2}, found.ToArray)
     End Sub
 
+    ''' <summary>The descriptions that the filter window lists.</summary>
+    Private Function listed(ByVal f As Form) As String
+        Dim s As New List(Of String)
+        For Each item As ListViewItem In CType(TestDb.Find(f, "lstTrans"), ListView).Items
+            s.Add(item.SubItems(3).Text)
+        Next
+        Return String.Join(", ", s.ToArray)
+    End Function
+
+    ''' <summary>alice's settings, read as her account window reads them.</summary>
+    Private Function aliceSettings() As clsUser
+        Dim objUser As New clsUser
+        objUser.UserName = "alice"
+        Return objUser
+    End Function
+
     <Fact>
-    Public Sub FilterListsTheMatchesWithTheirTotal()
+    Public Sub FilterListsTheMatches()
         makeAccount("4|Debit||Grocery store|25|Cleared", "3|Debit||Groceries|15.5|Pending", "2|Deposit||Pay|50|Pending", "1|ATM||Grocery cash|20|Pending", "5|Withdrawal|||5|Pending")
         Dim sDebits As String = "", sPending As String = ""
         run(onAcct(Sub(a) menu(a, "Tools", "Filter")), _
@@ -336,17 +349,17 @@ Public Class AccountTests
                                              CType(TestDb.Find(f, "cboType"), ComboBox).SelectedItem = "Debit"
                                              TestDb.Find(f, "textDesc").Text = "GROC"
                                              TestDb.Click(f, "Filter")
-                                             sDebits = CType(TestDb.Find(f, "lstTrans"), ListView).Items.Count & " " & TestDb.Find(f, "labelTotal").Text
+                                             sDebits = listed(f)
                                              CType(TestDb.Find(f, "cboType"), ComboBox).SelectedItem = "All"
                                              CType(TestDb.Find(f, "cboStatus"), ComboBox).SelectedItem = "Pending"
                                              TestDb.Find(f, "textDesc").Text = ""
                                              TestDb.Click(f, "Filter")
-                                             sPending = CType(TestDb.Find(f, "lstTrans"), ListView).Items.Count & " " & TestDb.Find(f, "labelTotal").Text
+                                             sPending = listed(f)
                                              f.MdiParent.Close()
                                          End Sub))
-        Assert.Equal("2 2 transaction(s)   Total: -40.50", sDebits)
-        ' Deposits add, the others take away; no text matches an empty description too
-        Assert.Equal("4 4 transaction(s)   Total: 9.50", sPending)
+        Assert.Equal("Grocery store, Groceries", sDebits)
+        ' No text matches an empty description too
+        Assert.Equal("Groceries, Pay, Grocery cash, ", sPending)
     End Sub
 
     <Fact>
@@ -373,7 +386,7 @@ Public Class AccountTests
                                         End Sub), _
             onAcct(Sub(a) a.MdiParent.Close()))
         Assert.Equal(New String() {"Mall", "Airport"}, items.ToArray)
-        Assert.Equal(2, New clsUser("alice").ATMDescriptions.size)
+        Assert.Equal(2, aliceSettings().ATMDescriptions.size)
     End Sub
 
     Private Function saveButton(ByVal f As Form) As ToolBarButton

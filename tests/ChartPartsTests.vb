@@ -195,6 +195,16 @@ Public Class EventProviderTests
     End Sub
 
     <Fact>
+    Public Sub ChartProviderDisposeUnadvisesEverySink()
+        Dim server As New Server
+        Dim events As _DMSChartEvents_Event = New _DMSChartEvents_EventProvider(server)
+        AddHandler events.Click, AddressOf onClick
+        AddHandler events.DblClick, AddressOf onDblClick
+        CType(events, IDisposable).Dispose()
+        Assert.Empty(server.Sinks)
+    End Sub
+
+    <Fact>
     Public Sub CatalogProviderAdvisesAndUnadvisesHandlers()
         Dim server As New Server
         Dim events As IDBNamespaceEvents_Event = New IDBNamespaceEvents_EventProvider(server)
@@ -211,5 +221,15 @@ Public Class EventProviderTests
             sink.OnObjectRemoved("Payees")
         Next
         Assert.Equal("Payees removed;", m_sSeen)
+    End Sub
+
+    <Fact>
+    Public Sub CatalogProviderDisposeUnadvisesEverySink()
+        Dim server As New Server
+        Dim events As IDBNamespaceEvents_Event = New IDBNamespaceEvents_EventProvider(server)
+        AddHandler events.OnObjectAdded, AddressOf onAdded
+        AddHandler events.OnObjectRemoved, AddressOf onRemoved
+        CType(events, IDisposable).Dispose()
+        Assert.Empty(server.Sinks)
     End Sub
 End Class

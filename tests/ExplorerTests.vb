@@ -135,7 +135,7 @@ Public Class ExplorerTests
     <Fact>
     Public Sub FileNewWritesTheAccountAndShowsItInTheExplorer()
         makeDb()
-        Dim strTree As String = "", strWindows As String = ""
+        Dim strTree As String = "", strWindows As String = "", strAfterLogout As String = "?"
         run(onMain(Sub(f) TestDb.FindMenu(f, "File", "New").PerformClick()), _
             TestDb.OnForm(Of NewAccountForm)(Sub(f)
                                                  TestDb.Find(f, "textUser").Text = "exdan"
@@ -148,12 +148,18 @@ Public Class ExplorerTests
             onMain(Sub(f)
                        strTree = explorer(f)
                        strWindows = accountForms(f)
+                       ' The new user is logged in: Logout is offered and closes the window
+                       treeMenu(f, "Logout", "exdan")
+                   End Sub), _
+            onMain(Sub(f)
+                       strAfterLogout = accountForms(f)
                        f.Close()
                    End Sub))
 
         Assert.Equal("exdan|pd|3|Visa|0|25.5", rows("SELECT * FROM ID WHERE [UserName] = 'exdan'"))
         Assert.Equal("exann: Checking; exben: Checking (shared by exann); excal: Cash; exdan: Visa", strTree)
         Assert.Equal("Account: Visa (exdan)", strWindows)
+        Assert.Equal("", strAfterLogout)
         Assert.Equal(30, Registry.LocalMachine.OpenSubKey("SOFTWARE\Bank Statement\exdan").GetValue("NumDays"))
     End Sub
 
@@ -264,6 +270,29 @@ Public Class ExplorerTests
         Assert.Equal("exann|pa|0; excal|pc|1; exeve|pe|1", rows("SELECT [UserName], [password], [Child] FROM ID WHERE [TableID] = 1 ORDER BY [UserName]"))
         Assert.Equal("exann: Checking; excal: Cash, Checking (shared by exann); exeve: Checking (shared by exann)", strTree)
         Assert.NotNull(Registry.LocalMachine.OpenSubKey("SOFTWARE\Bank Statement\exeve"))
+    End Sub
+
+    <Fact>
+    Public Sub ToolsAddRemoveUsersActsOnTheActiveWindowOnly()
+        makeDb()
+        Dim bOffered As Boolean = True, strAcct As String = "", strShared As String = ""
+        run(onMain(Sub(f)
+                       bOffered = TestDb.FindMenu(f, "Tools", "Add / Remove Users").Enabled
+                       ' A right click on a user node leaves no account node selected
+                       treeMenu(f, "Expand", "excal")
+                   End Sub), _
+            fileOpen("exann", "pa", "Checking"), _
+            onMain(Sub(f) TestDb.FindMenu(f, "Tools", "Add / Remove Users").PerformClick()), _
+            TestDb.OnForm(Of UserForm)(Sub(f)
+                                           strAcct = TestDb.Find(f, "textAcct").Text
+                                           strShared = String.Join(", ", CType(TestDb.Find(f, "lboUser"), ListBox).Items.Cast(Of String).ToArray)
+                                           f.Close()
+                                       End Sub), _
+            onMain(Sub(f) f.Close()))
+
+        Assert.False(bOffered)
+        Assert.Equal("Checking", strAcct)
+        Assert.Equal("exben", strShared)
     End Sub
 
     <Fact>

@@ -5,17 +5,6 @@ Imports Xunit
 
 Public Class MenuIconProviderTests
     <Fact>
-    Public Sub ImageIndexPerItemWithMinusOneForNone()
-        Dim provider As New MenuIconProvider.MenuIconProvider
-        Dim first As New MenuItem("First"), second As New MenuItem("Second")
-        provider.SetImageIndex(first, 3)
-        Assert.Equal(3, provider.GetImageIndex(first))
-        Assert.Equal(-1, provider.GetImageIndex(second))
-        provider.SetImageIndex(first, 5)
-        Assert.Equal(5, provider.GetImageIndex(first))
-    End Sub
-
-    <Fact>
     Public Sub ExtendsOnlyMenuItemsBelowTheMenuBar()
         Dim provider As IExtenderProvider = New MenuIconProvider.MenuIconProvider
         Dim top As New MenuItem("File"), child As New MenuItem("Open")
@@ -52,5 +41,26 @@ Public Class MenuIconProviderTests
         Dim separator As MeasureItemEventArgs = measure(provider, New MenuItem("-"))
         Assert.Equal(4, separator.ItemWidth)
         Assert.Equal(4, separator.ItemHeight)
+    End Sub
+
+    ''' <summary>The rightmost column that the item's drawing inks, past the icon cell.</summary>
+    Private Function inkRight(ByVal strText As String, ByVal state As DrawItemState) As Integer
+        Dim provider As New MenuIconProvider.MenuIconProvider
+        Using bmp As New Bitmap(200, 24), g As Graphics = Graphics.FromImage(bmp)
+            provider.menuDraw(New MenuItem(strText), New DrawItemEventArgs(g, New Control().Font, New Rectangle(0, 0, 200, 24), 0, state))
+            Dim back As Color = bmp.GetPixel(199, 0)
+            For x As Integer = 199 To 30 Step -1
+                For y As Integer = 0 To 23
+                    If bmp.GetPixel(x, y) <> back Then Return x
+                Next
+            Next
+        End Using
+        Return 0
+    End Function
+
+    <Fact>
+    Public Sub AmpersandMarksTheHotkeyOfEnabledAndDisabledItems()
+        Assert.Equal(inkRight("Save", DrawItemState.None), inkRight("&Save", DrawItemState.None))
+        Assert.Equal(inkRight("Save", DrawItemState.Disabled), inkRight("&Save", DrawItemState.Disabled))
     End Sub
 End Class

@@ -36,8 +36,10 @@ Public Class StartTests
     <InlineData(40, 1)>
     <InlineData(5, -3)>
     Public Sub ExpiredTrialIsMarkedAndCancelEndsTheStart(ByVal installedDaysAgo As Integer, ByVal lastOpenDaysAgo As Integer)
-        ' 40 days after installing, or with the clock set back before the last start.
+        ' 40 days after installing, or with the clock set back before the last start; a Key that
+        ' can't be read counts as none.
         TestDb.Make(installedDaysAgo, lastOpenDaysAgo)
+        Registry.LocalMachine.OpenSubKey("SOFTWARE\Bank Statement", True).SetValue("Key", "ZZZZ")
         Dim strTitle As String = "", strLabel As String = ""
         Dim bShown As Boolean = TestDb.Run( _
             TestDb.OnForm(Of TrialForm)(Sub(f)

@@ -95,18 +95,6 @@ Public Class AccountForm
         End Get
     End Property
 
-    Public ReadOnly Property CanUndo() As Boolean
-        Get
-            Return Not m_UndoStack.isEmpty
-        End Get
-    End Property
-
-    Public ReadOnly Property CanRedo() As Boolean
-        Get
-            Return Not m_RedoStack.isEmpty
-        End Get
-    End Property
-
     Private Sub loadFromDatabase()
         Dim trans As Transaction
         Dim dtrReader As Odbc.OdbcDataReader = readQuery("SELECT [TableID], [BeginBal] FROM [ID] WHERE [UserName] = ? AND [AcctName] = ?", m_sUser, m_sAcct)

@@ -29,7 +29,6 @@ Partial Class FilterForm
     Friend WithEvents colDesc As System.Windows.Forms.ColumnHeader
     Friend WithEvents colAmount As System.Windows.Forms.ColumnHeader
     Friend WithEvents colStatus As System.Windows.Forms.ColumnHeader
-    Friend WithEvents labelTotal As System.Windows.Forms.Label
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -50,7 +49,6 @@ Partial Class FilterForm
         Me.colDesc = New System.Windows.Forms.ColumnHeader
         Me.colAmount = New System.Windows.Forms.ColumnHeader
         Me.colStatus = New System.Windows.Forms.ColumnHeader
-        Me.labelTotal = New System.Windows.Forms.Label
         Me.filterPanel.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -137,7 +135,7 @@ Partial Class FilterForm
         Me.lstTrans.Location = New System.Drawing.Point(0, 56)
         Me.lstTrans.MultiSelect = False
         Me.lstTrans.Name = "lstTrans"
-        Me.lstTrans.Size = New System.Drawing.Size(520, 214)
+        Me.lstTrans.Size = New System.Drawing.Size(520, 234)
         Me.lstTrans.TabIndex = 4
         Me.lstTrans.View = System.Windows.Forms.View.Details
         '
@@ -172,24 +170,12 @@ Partial Class FilterForm
         Me.colStatus.Text = "Status"
         Me.colStatus.Width = 64
         '
-        'labelTotal
-        '
-        Me.labelTotal.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.labelTotal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.labelTotal.Location = New System.Drawing.Point(0, 270)
-        Me.labelTotal.Name = "labelTotal"
-        Me.labelTotal.Size = New System.Drawing.Size(520, 20)
-        Me.labelTotal.TabIndex = 8
-        Me.labelTotal.Text = "Total:"
-        Me.labelTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        '
         'FilterForm
         '
         Me.AcceptButton = Me.buttFilter
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(520, 290)
         Me.Controls.Add(Me.lstTrans)
-        Me.Controls.Add(Me.labelTotal)
         Me.Controls.Add(Me.filterPanel)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "FilterForm"

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lists the transactions of an account window that match a type, a status and a text held in
-''' the description, with their total (deposits added, the others taken away).
+''' the description.
 ''' </summary>
 Public Class FilterForm
     Inherits System.Windows.Forms.Form
@@ -24,7 +24,6 @@ Public Class FilterForm
     ' "All" is item 0 of both lists; the opening balance is never listed
     Private Sub buttFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttFilter.Click
         Dim i As Integer, trans As Transaction, item As ListViewItem
-        Dim dblTotal As Double = 0
         lstTrans.Items.Clear()
         With m_AcctFrm.TransactionList
             For i = 1 To .size - 1
@@ -38,14 +37,8 @@ Public Class FilterForm
                     item.SubItems.Add(trans.Description)
                     item.SubItems.Add(trans.amtToString)
                     item.SubItems.Add(statusToString(trans.Status))
-                    If trans.TransactionType = TransType.eDeposit Then
-                        dblTotal += trans.Amount
-                    Else
-                        dblTotal -= trans.Amount
-                    End If
                 End If
             Next
         End With
-        labelTotal.Text = lstTrans.Items.Count & " transaction(s)   Total: " & Format(dblTotal, "#,###,##0.00")
     End Sub
 End Class

@@ -53,30 +53,13 @@ Partial Public Class MainForm
         For Each mnuItem In mnuTrans.MenuItems
             mnuItem.Enabled = bEnable
         Next
-        For Each mnuItem In New MenuItem() {mnuFileSave, mnuFilePrint, mnuViewPref, mnuToolFind, mnuToolFilter, mnuToolChart, mnuToolDescEdit}
+        For Each mnuItem In New MenuItem() {mnuFileSave, mnuFilePrint, mnuViewPref, mnuToolFind, mnuToolFilter, mnuToolChart, mnuToolDescEdit, mnuToolUser}
             mnuItem.Enabled = bEnable
         Next
         Dim toolButt As ToolBarButton
-        For Each toolButt In New ToolBarButton() {toolSave, toolPrint, toolFind, toolFont, toolEdit, toolUndo, toolRedo, toolDelete, toolTrans, toolDown, toolUp, toolGraph, toolFilter}
+        For Each toolButt In New ToolBarButton() {toolSave, toolPrint, toolFind, toolFont, toolEdit, toolUndo, toolRedo, toolDelete, toolTrans, toolDown, toolUp, toolGraph, toolFilter, toolUser}
             toolButt.Enabled = bEnable
         Next
-    End Sub
-
-    ' Enables the Edit items for the active window: a selection (not the opening balance for
-    ' delete and moves), something to undo or redo. Mono opens the menu with Popup, not Click.
-    Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Click, mnuEdit.Popup
-        Dim trans As Transaction = Nothing
-        Dim nLast As Integer
-        enableAcctItems()
-        If activeAcctFrm Is Nothing Then Exit Sub
-        trans = activeAcctFrm.SelectedTransaction
-        nLast = activeAcctFrm.TransactionList.size - 1
-        mnuEditUndo.Enabled = activeAcctFrm.CanUndo
-        mnuEditRedo.Enabled = activeAcctFrm.CanRedo
-        mnuEditEdit.Enabled = Not trans Is Nothing
-        mnuEditDelete.Enabled = Not trans Is Nothing AndAlso trans.TransactionListIndex > 0
-        mnuEditMoveUp.Enabled = Not trans Is Nothing AndAlso trans.TransactionListIndex > 1
-        mnuEditMoveDown.Enabled = mnuEditDelete.Enabled AndAlso trans.TransactionListIndex < nLast
     End Sub
 
     Private Sub mnuEditEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditEdit.Click

@@ -237,6 +237,8 @@ Partial Public Class MainForm
 
         If Not nonQuery("INSERT INTO ID ([UserName], [password], [TableID], [AcctName], [Child], [BeginBal]) VALUES (?, ?, ?, ?, 0, ?)", _
                         strUser, strPasswd, intID, strAcct, dBalance) Then Exit Sub
+        ' The password was just typed, so the user is logged in as after a successful login.
+        addLoggedInUser(strUser)
 
         If bNewUser Then
             Dim objUser As New clsUser

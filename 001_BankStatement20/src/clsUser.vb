@@ -32,11 +32,6 @@ Public Class clsUser
         loadDefaults()
     End Sub
 
-    Public Sub New(ByVal strUserName As String)
-        Me.New()
-        UserName = strUserName
-    End Sub
-
     ''' <summary>
     ''' Setting the name reads that user's settings; values not stored keep their defaults.
     ''' </summary>

@@ -2159,6 +2159,26 @@ namespace MSChart20Lib {
       }
     }
     /// <summary>
+    /// Runs from Dispose or from the runtime. Unadvises every sink helper still listed and lets go
+    /// of the connection point, as the remove methods do for the last handler; a connection point
+    /// that isn't a COM object (there is no COM under Mono) has no reference to release.
+    /// </summary>
+    ~_DMSChartEvents_EventProvider() { 
+      System.Threading.Monitor.Enter(this); 
+      try { 
+        if (m_ConnectionPoint != null) { 
+          foreach (_DMSChartEvents_SinkHelper helper in m_aEventSinkHelpers) 
+            m_ConnectionPoint.Unadvise(helper.m_dwCookie); 
+          if (Marshal.IsComObject(m_ConnectionPoint)) 
+            Marshal.ReleaseComObject(m_ConnectionPoint); 
+          m_ConnectionPoint = null; 
+          m_aEventSinkHelpers = null; 
+        } 
+      } finally { 
+        System.Threading.Monitor.Exit(this); 
+      }
+    }
+    /// <summary>
     /// Only stores the container; no connection is made until the first handler is added. The cast
     /// throws InvalidCastException if the object is not a UCOMIConnectionPointContainer.
     /// </summary>

@@ -621,6 +621,36 @@ namespace DBNamespaceLib
          }
       }
 
+      /// <summary>
+      /// Runs from Dispose or from the runtime. Unadvises every sink helper still listed and lets
+      /// go of the connection point, as the remove methods do for the last handler; a connection
+      /// point that isn't a COM object (there is no COM under Mono) has no reference to release.
+      /// </summary>
+      ~IDBNamespaceEvents_EventProvider()
+      {
+         System.Threading.Monitor.Enter(this);
+         try
+         {
+            if (m_ConnectionPoint != null)
+            {
+               foreach (IDBNamespaceEvents_SinkHelper EventSinkHelper in m_aEventSinkHelpers)
+               {
+                  m_ConnectionPoint.Unadvise(EventSinkHelper.m_dwCookie);
+               }
+               if (Marshal.IsComObject(m_ConnectionPoint))
+               {
+                  Marshal.ReleaseComObject(m_ConnectionPoint);
+               }
+               m_ConnectionPoint = null;
+               m_aEventSinkHelpers = null;
+            }
+         }
+         finally
+         {
+            System.Threading.Monitor.Exit(this);
+         }
+      }
+
       // Constructor for the IDBNamespaceEvents_EventProvider class.
       public IDBNamespaceEvents_EventProvider(object ConnectionPointContainer)
       {

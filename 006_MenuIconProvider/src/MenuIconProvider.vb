@@ -298,6 +298,7 @@ Public Class MenuIconProvider
                 g.DrawString(GetFriendlyShortcut(mi.Shortcut), menuFont, textBrush, menuText, f)
             Else
                 'If the menu item is disabled, paint it so.
+                f.HotkeyPrefix = Drawing.Text.HotkeyPrefix.Show
                 ControlPaint.DrawStringDisabled(g, txt, menuFont, System.Drawing.SystemColors.ControlLightLight, menuText, f)
 
                 ' Disabled text and shortcut use the same layout as enabled ones, only drawn
