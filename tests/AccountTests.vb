@@ -324,15 +324,6 @@ Public Class AccountTests
         Assert.Equal(New Integer() {2, 3, 1, 2}, found.ToArray)
     End Sub
 
-    ''' <summary>The descriptions that the filter window lists.</summary>
-    Private Function listed(ByVal f As Form) As String
-        Dim s As New List(Of String)
-        For Each item As ListViewItem In CType(TestDb.Find(f, "lstTrans"), ListView).Items
-            s.Add(item.SubItems(3).Text)
-        Next
-        Return String.Join(", ", s.ToArray)
-    End Function
-
     ''' <summary>alice's settings, read as her account window reads them.</summary>
     Private Function aliceSettings() As clsUser
         Dim objUser As New clsUser
@@ -349,17 +340,18 @@ Public Class AccountTests
                                              CType(TestDb.Find(f, "cboType"), ComboBox).SelectedItem = "Debit"
                                              TestDb.Find(f, "textDesc").Text = "GROC"
                                              TestDb.Click(f, "Filter")
-                                             sDebits = listed(f)
+                                             sDebits = statement(f)
                                              CType(TestDb.Find(f, "cboType"), ComboBox).SelectedItem = "All"
                                              CType(TestDb.Find(f, "cboStatus"), ComboBox).SelectedItem = "Pending"
                                              TestDb.Find(f, "textDesc").Text = ""
                                              TestDb.Click(f, "Filter")
-                                             sPending = listed(f)
+                                             sPending = statement(f)
                                              f.MdiParent.Close()
                                          End Sub))
-        Assert.Equal("Grocery store, Groceries", sDebits)
+        ' The filter window's rows read "description status"
+        Assert.Equal("Grocery store Cleared, Groceries Pending", sDebits)
         ' No text matches an empty description too
-        Assert.Equal("Groceries, Pay, Grocery cash, ", sPending)
+        Assert.Equal("Groceries Pending, Pay Pending, Grocery cash Pending,  Pending", sPending)
     End Sub
 
     <Fact>
