@@ -62,6 +62,11 @@ Partial Public Class MainForm
         Next
     End Sub
 
+    ' Mono opens a top-level menu with Popup, not Click
+    Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Click, mnuEdit.Popup
+        enableAcctItems()
+    End Sub
+
     Private Sub mnuEditEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditEdit.Click
         Dim trans As Transaction = activeAcctFrm.SelectedTransaction
         If trans Is Nothing Then Exit Sub
