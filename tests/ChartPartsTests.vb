@@ -179,6 +179,8 @@ Public Class EventProviderTests
     Public Sub ChartProviderAdvisesAndUnadvisesHandlers()
         Dim server As New Server
         Dim events As _DMSChartEvents_Event = New _DMSChartEvents_EventProvider(server)
+        ' A handler removed before any was added (no sink list yet) leaves nothing to do
+        RemoveHandler events.Click, AddressOf onClick
 
         AddHandler events.Click, AddressOf onClick
         AddHandler events.DblClick, AddressOf onDblClick
@@ -208,6 +210,8 @@ Public Class EventProviderTests
     Public Sub CatalogProviderAdvisesAndUnadvisesHandlers()
         Dim server As New Server
         Dim events As IDBNamespaceEvents_Event = New IDBNamespaceEvents_EventProvider(server)
+        ' A handler removed before any was added (no sink list yet) leaves nothing to do
+        RemoveHandler events.OnObjectAdded, AddressOf onAdded
 
         AddHandler events.OnObjectAdded, AddressOf onAdded
         AddHandler events.OnObjectRemoved, AddressOf onRemoved

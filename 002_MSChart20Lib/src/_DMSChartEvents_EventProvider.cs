@@ -77,10 +77,11 @@ namespace MSChart20Lib {
       // another removal on this provider.
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         // len is read once before the loop, but the loop breaks right after RemoveAt, so the
-        // shortened list is never indexed with the old count. If no helper matches, the loop runs
-        // out and nothing changes.
+        // shortened list is never indexed with the old count. If no helper matches, or there is
+        // no list (before the first add, after the last remove), the loop runs out and nothing
+        // changes.
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           // Helpers registered for other events leave this field null, so the null test skips them
@@ -139,7 +140,7 @@ namespace MSChart20Lib {
     public void remove_MouseMove(_DMSChartEvents_MouseMoveEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_MouseMoveDelegate != null && helper.m_MouseMoveDelegate.Equals(handler)) { 
@@ -181,7 +182,7 @@ namespace MSChart20Lib {
     public void remove_MouseDown(_DMSChartEvents_MouseDownEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_MouseDownDelegate != null && helper.m_MouseDownDelegate.Equals(handler)) { 
@@ -223,7 +224,7 @@ namespace MSChart20Lib {
     public void remove_KeyUp(_DMSChartEvents_KeyUpEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_KeyUpDelegate != null && helper.m_KeyUpDelegate.Equals(handler)) { 
@@ -265,7 +266,7 @@ namespace MSChart20Lib {
     public void remove_KeyPress(_DMSChartEvents_KeyPressEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_KeyPressDelegate != null && helper.m_KeyPressDelegate.Equals(handler)) { 
@@ -307,7 +308,7 @@ namespace MSChart20Lib {
     public void remove_KeyDown(_DMSChartEvents_KeyDownEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_KeyDownDelegate != null && helper.m_KeyDownDelegate.Equals(handler)) { 
@@ -349,7 +350,7 @@ namespace MSChart20Lib {
     public void remove_DblClick(_DMSChartEvents_DblClickEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_DblClickDelegate != null && helper.m_DblClickDelegate.Equals(handler)) { 
@@ -391,7 +392,7 @@ namespace MSChart20Lib {
     public void remove_Click(_DMSChartEvents_ClickEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_ClickDelegate != null && helper.m_ClickDelegate.Equals(handler)) { 
@@ -433,7 +434,7 @@ namespace MSChart20Lib {
     public void remove_DonePainting(_DMSChartEvents_DonePaintingEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_DonePaintingDelegate != null && helper.m_DonePaintingDelegate.Equals(handler)) { 
@@ -475,7 +476,7 @@ namespace MSChart20Lib {
     public void remove_DataUpdated(_DMSChartEvents_DataUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_DataUpdatedDelegate != null && helper.m_DataUpdatedDelegate.Equals(handler)) { 
@@ -517,7 +518,7 @@ namespace MSChart20Lib {
     public void remove_TitleUpdated(_DMSChartEvents_TitleUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_TitleUpdatedDelegate != null && helper.m_TitleUpdatedDelegate.Equals(handler)) { 
@@ -560,7 +561,7 @@ namespace MSChart20Lib {
     public void remove_SeriesUpdated(_DMSChartEvents_SeriesUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_SeriesUpdatedDelegate != null && helper.m_SeriesUpdatedDelegate.Equals(handler)) { 
@@ -603,7 +604,7 @@ namespace MSChart20Lib {
     public void remove_PointLabelUpdated(_DMSChartEvents_PointLabelUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PointLabelUpdatedDelegate != null && helper.m_PointLabelUpdatedDelegate.Equals(handler)) { 
@@ -645,7 +646,7 @@ namespace MSChart20Lib {
     public void remove_PointUpdated(_DMSChartEvents_PointUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PointUpdatedDelegate != null && helper.m_PointUpdatedDelegate.Equals(handler)) { 
@@ -687,7 +688,7 @@ namespace MSChart20Lib {
     public void remove_PlotUpdated(_DMSChartEvents_PlotUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PlotUpdatedDelegate != null && helper.m_PlotUpdatedDelegate.Equals(handler)) { 
@@ -730,7 +731,7 @@ namespace MSChart20Lib {
     public void remove_LegendUpdated(_DMSChartEvents_LegendUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_LegendUpdatedDelegate != null && helper.m_LegendUpdatedDelegate.Equals(handler)) { 
@@ -773,7 +774,7 @@ namespace MSChart20Lib {
     public void remove_FootnoteUpdated(_DMSChartEvents_FootnoteUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_FootnoteUpdatedDelegate != null && helper.m_FootnoteUpdatedDelegate.Equals(handler)) { 
@@ -815,7 +816,7 @@ namespace MSChart20Lib {
     public void remove_ChartUpdated(_DMSChartEvents_ChartUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_ChartUpdatedDelegate != null && helper.m_ChartUpdatedDelegate.Equals(handler)) { 
@@ -858,7 +859,7 @@ namespace MSChart20Lib {
     public void remove_AxisTitleUpdated(_DMSChartEvents_AxisTitleUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisTitleUpdatedDelegate != null && helper.m_AxisTitleUpdatedDelegate.Equals(handler)) { 
@@ -901,7 +902,7 @@ namespace MSChart20Lib {
     public void remove_AxisLabelUpdated(_DMSChartEvents_AxisLabelUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisLabelUpdatedDelegate != null && helper.m_AxisLabelUpdatedDelegate.Equals(handler)) { 
@@ -943,7 +944,7 @@ namespace MSChart20Lib {
     public void remove_AxisUpdated(_DMSChartEvents_AxisUpdatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisUpdatedDelegate != null && helper.m_AxisUpdatedDelegate.Equals(handler)) { 
@@ -986,7 +987,7 @@ namespace MSChart20Lib {
     public void remove_SeriesActivated(_DMSChartEvents_SeriesActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_SeriesActivatedDelegate != null && helper.m_SeriesActivatedDelegate.Equals(handler)) { 
@@ -1029,7 +1030,7 @@ namespace MSChart20Lib {
     public void remove_PointLabelActivated(_DMSChartEvents_PointLabelActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PointLabelActivatedDelegate != null && helper.m_PointLabelActivatedDelegate.Equals(handler)) { 
@@ -1072,7 +1073,7 @@ namespace MSChart20Lib {
     public void remove_PointActivated(_DMSChartEvents_PointActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PointActivatedDelegate != null && helper.m_PointActivatedDelegate.Equals(handler)) { 
@@ -1115,7 +1116,7 @@ namespace MSChart20Lib {
     public void remove_AxisTitleActivated(_DMSChartEvents_AxisTitleActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisTitleActivatedDelegate != null && helper.m_AxisTitleActivatedDelegate.Equals(handler)) { 
@@ -1158,7 +1159,7 @@ namespace MSChart20Lib {
     public void remove_AxisLabelActivated(_DMSChartEvents_AxisLabelActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisLabelActivatedDelegate != null && helper.m_AxisLabelActivatedDelegate.Equals(handler)) { 
@@ -1201,7 +1202,7 @@ namespace MSChart20Lib {
     public void remove_AxisActivated(_DMSChartEvents_AxisActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisActivatedDelegate != null && helper.m_AxisActivatedDelegate.Equals(handler)) { 
@@ -1244,7 +1245,7 @@ namespace MSChart20Lib {
     public void remove_PlotActivated(_DMSChartEvents_PlotActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PlotActivatedDelegate != null && helper.m_PlotActivatedDelegate.Equals(handler)) { 
@@ -1287,7 +1288,7 @@ namespace MSChart20Lib {
     public void remove_LegendActivated(_DMSChartEvents_LegendActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_LegendActivatedDelegate != null && helper.m_LegendActivatedDelegate.Equals(handler)) { 
@@ -1330,7 +1331,7 @@ namespace MSChart20Lib {
     public void remove_FootnoteActivated(_DMSChartEvents_FootnoteActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_FootnoteActivatedDelegate != null && helper.m_FootnoteActivatedDelegate.Equals(handler)) { 
@@ -1373,7 +1374,7 @@ namespace MSChart20Lib {
     public void remove_TitleActivated(_DMSChartEvents_TitleActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_TitleActivatedDelegate != null && helper.m_TitleActivatedDelegate.Equals(handler)) { 
@@ -1416,7 +1417,7 @@ namespace MSChart20Lib {
     public void remove_ChartActivated(_DMSChartEvents_ChartActivatedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_ChartActivatedDelegate != null && helper.m_ChartActivatedDelegate.Equals(handler)) { 
@@ -1459,7 +1460,7 @@ namespace MSChart20Lib {
     public void remove_SeriesSelected(_DMSChartEvents_SeriesSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_SeriesSelectedDelegate != null && helper.m_SeriesSelectedDelegate.Equals(handler)) { 
@@ -1502,7 +1503,7 @@ namespace MSChart20Lib {
     public void remove_PointLabelSelected(_DMSChartEvents_PointLabelSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PointLabelSelectedDelegate != null && helper.m_PointLabelSelectedDelegate.Equals(handler)) { 
@@ -1545,7 +1546,7 @@ namespace MSChart20Lib {
     public void remove_PointSelected(_DMSChartEvents_PointSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PointSelectedDelegate != null && helper.m_PointSelectedDelegate.Equals(handler)) { 
@@ -1588,7 +1589,7 @@ namespace MSChart20Lib {
     public void remove_AxisTitleSelected(_DMSChartEvents_AxisTitleSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisTitleSelectedDelegate != null && helper.m_AxisTitleSelectedDelegate.Equals(handler)) { 
@@ -1631,7 +1632,7 @@ namespace MSChart20Lib {
     public void remove_AxisLabelSelected(_DMSChartEvents_AxisLabelSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisLabelSelectedDelegate != null && helper.m_AxisLabelSelectedDelegate.Equals(handler)) { 
@@ -1673,7 +1674,7 @@ namespace MSChart20Lib {
     public void remove_AxisSelected(_DMSChartEvents_AxisSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_AxisSelectedDelegate != null && helper.m_AxisSelectedDelegate.Equals(handler)) { 
@@ -1715,7 +1716,7 @@ namespace MSChart20Lib {
     public void remove_PlotSelected(_DMSChartEvents_PlotSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_PlotSelectedDelegate != null && helper.m_PlotSelectedDelegate.Equals(handler)) { 
@@ -1758,7 +1759,7 @@ namespace MSChart20Lib {
     public void remove_LegendSelected(_DMSChartEvents_LegendSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_LegendSelectedDelegate != null && helper.m_LegendSelectedDelegate.Equals(handler)) { 
@@ -1801,7 +1802,7 @@ namespace MSChart20Lib {
     public void remove_FootnoteSelected(_DMSChartEvents_FootnoteSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_FootnoteSelectedDelegate != null && helper.m_FootnoteSelectedDelegate.Equals(handler)) { 
@@ -1844,7 +1845,7 @@ namespace MSChart20Lib {
     public void remove_TitleSelected(_DMSChartEvents_TitleSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_TitleSelectedDelegate != null && helper.m_TitleSelectedDelegate.Equals(handler)) { 
@@ -1887,7 +1888,7 @@ namespace MSChart20Lib {
     public void remove_ChartSelected(_DMSChartEvents_ChartSelectedEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_ChartSelectedDelegate != null && helper.m_ChartSelectedDelegate.Equals(handler)) { 
@@ -1929,7 +1930,7 @@ namespace MSChart20Lib {
     public void remove_OLEDragDrop(_DMSChartEvents_OLEDragDropEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_OLEDragDropDelegate != null && helper.m_OLEDragDropDelegate.Equals(handler)) { 
@@ -1971,7 +1972,7 @@ namespace MSChart20Lib {
     public void remove_OLEDragOver(_DMSChartEvents_OLEDragOverEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_OLEDragOverDelegate != null && helper.m_OLEDragOverDelegate.Equals(handler)) { 
@@ -2014,7 +2015,7 @@ namespace MSChart20Lib {
     public void remove_OLECompleteDrag(_DMSChartEvents_OLECompleteDragEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_OLECompleteDragDelegate != null && helper.m_OLECompleteDragDelegate.Equals(handler)) { 
@@ -2056,7 +2057,7 @@ namespace MSChart20Lib {
     public void remove_OLESetData(_DMSChartEvents_OLESetDataEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_OLESetDataDelegate != null && helper.m_OLESetDataDelegate.Equals(handler)) { 
@@ -2099,7 +2100,7 @@ namespace MSChart20Lib {
     public void remove_OLEGiveFeedback(_DMSChartEvents_OLEGiveFeedbackEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_OLEGiveFeedbackDelegate != null && helper.m_OLEGiveFeedbackDelegate.Equals(handler)) { 
@@ -2141,7 +2142,7 @@ namespace MSChart20Lib {
     public void remove_OLEStartDrag(_DMSChartEvents_OLEStartDragEventHandler handler) { 
       System.Threading.Monitor.Enter(this); 
       try { 
-        int len = m_aEventSinkHelpers.Count;
+        int len = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
         for (int i = 0 ; i < len ; i++) { 
           _DMSChartEvents_SinkHelper helper = (_DMSChartEvents_SinkHelper) m_aEventSinkHelpers[i];
           if (helper.m_OLEStartDragDelegate != null && helper.m_OLEStartDragDelegate.Equals(handler)) { 

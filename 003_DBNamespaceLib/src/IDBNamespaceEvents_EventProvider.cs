@@ -99,8 +99,9 @@ namespace DBNamespaceLib
          System.Threading.Monitor.Enter(this);
          try
          {
-            // Go through the list of sinks until the sink is found.
-            int count = m_aEventSinkHelpers.Count;
+            // Go through the list of sinks until the sink is found; with no list (before the
+            // first add, after the last remove) there is nothing to go through.
+            int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
             // count is read once, before the loop. That is only sound because the loop breaks
             // right after RemoveAt, so the shrunken list is never indexed with the old bound.
             for (int index = 0; index < count; ++index)
@@ -190,8 +191,9 @@ namespace DBNamespaceLib
          System.Threading.Monitor.Enter(this);
          try
          {
-            // Go through the list of sinks until the sink is found.
-            int count = m_aEventSinkHelpers.Count;
+            // Go through the list of sinks until the sink is found; with no list (before the
+            // first add, after the last remove) there is nothing to go through.
+            int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
             for (int index = 0; index < count; ++index)
             {
                // Get the current sink.
@@ -269,8 +271,9 @@ namespace DBNamespaceLib
          System.Threading.Monitor.Enter(this);
          try
          {
-            // Go through the list of sinks until the sink is found.
-            int count = m_aEventSinkHelpers.Count;
+            // Go through the list of sinks until the sink is found; with no list (before the
+            // first add, after the last remove) there is nothing to go through.
+            int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
             for (int index = 0; index < count; ++index)
             {
                // Get the current sink.
@@ -348,8 +351,9 @@ namespace DBNamespaceLib
          System.Threading.Monitor.Enter(this);
          try
          {
-            // Go through the list of sinks until the sink is found.
-            int count = m_aEventSinkHelpers.Count;
+            // Go through the list of sinks until the sink is found; with no list (before the
+            // first add, after the last remove) there is nothing to go through.
+            int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
             for (int index = 0; index < count; ++index)
             {
                // Get the current sink.
@@ -427,8 +431,9 @@ namespace DBNamespaceLib
          System.Threading.Monitor.Enter(this);
          try
          {
-            // Go through the list of sinks until the sink is found.
-            int count = m_aEventSinkHelpers.Count;
+            // Go through the list of sinks until the sink is found; with no list (before the
+            // first add, after the last remove) there is nothing to go through.
+            int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
             for (int index = 0; index < count; ++index)
             {
                // Get the current sink.
@@ -506,8 +511,9 @@ namespace DBNamespaceLib
          System.Threading.Monitor.Enter(this);
          try
          {
-            // Go through the list of sinks until the sink is found.
-            int count = m_aEventSinkHelpers.Count;
+            // Go through the list of sinks until the sink is found; with no list (before the
+            // first add, after the last remove) there is nothing to go through.
+            int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
             for (int index = 0; index < count; ++index)
             {
                // Get the current sink.
@@ -585,8 +591,9 @@ namespace DBNamespaceLib
          System.Threading.Monitor.Enter(this);
          try
          {
-            // Go through the list of sinks until the sink is found.
-            int count = m_aEventSinkHelpers.Count;
+            // Go through the list of sinks until the sink is found; with no list (before the
+            // first add, after the last remove) there is nothing to go through.
+            int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
             for (int index = 0; index < count; ++index)
             {
                // Get the current sink.
