@@ -111,11 +111,10 @@ ErrExit:
     Public Function remove(ByVal n As Integer) As Object
         'Validate the index and get the data
         Dim pAddress As Node
-        ' getData checks the range, but an item that holds Nothing also returns Nothing and is
-        ' left in place.
+        ' The range is checked on the index, so an item that holds Nothing is removed too.
         remove = getData(n)
 
-        If remove Is Nothing Then
+        If isEmpty() Or n >= size() Or n < 0 Then
             remove = Nothing
             Exit Function
         End If
