@@ -76,11 +76,15 @@ Public Class MenuIconProvider
     Public Sub SetDrawSpecial(ByVal ctl As System.Windows.Forms.MenuItem, ByVal value As Boolean)
         If Not _imageList Is Nothing Then
             ' Owner drawing is hooked only at run time, so the designer keeps showing standard
-            ' menus.
+            ' menus. Handlers from an earlier call are taken off first, so each is hooked once.
             If Not DesignMode Then
-                AddHandler ctl.MeasureItem, AddressOf menuMeasure
-                AddHandler ctl.DrawItem, AddressOf menuDraw
-                ctl.OwnerDraw = True
+                RemoveHandler ctl.MeasureItem, AddressOf menuMeasure
+                RemoveHandler ctl.DrawItem, AddressOf menuDraw
+                If value Then
+                    AddHandler ctl.MeasureItem, AddressOf menuMeasure
+                    AddHandler ctl.DrawItem, AddressOf menuDraw
+                End If
+                ctl.OwnerDraw = value
             End If
         End If
     End Sub
@@ -211,7 +215,7 @@ Public Class MenuIconProvider
                 itemSize = _imageList.ImageSize
                 ' And binds tighter than Or, so this reads (selected And havePicture) Or
                 ' checked.
-                outer.X = itemSize.Width + (_itemPadding * 2) + 1
+                outer.X += itemSize.Width + (_itemPadding * 2) + 1
                 outer.Width -= itemSize.Width + (_itemPadding * 2) + 1
             End If
 
@@ -232,7 +236,7 @@ Public Class MenuIconProvider
                 'Is the item disabled?
                 If disabled Then
                     'Yes, paint it dimmed.
-                    ControlPaint.DrawImageDisabled(g, bitmap, e.Bounds.Left + _itemPadding + 1, e.Bounds.Top + _itemPadding + 1, (New Pen(background).Color))
+                    ControlPaint.DrawImageDisabled(g, bitmap, e.Bounds.Left + _itemPadding + 1, e.Bounds.Top + _itemPadding + 1, CType(background, SolidBrush).Color)
                 Else
                     'No, paint it normally.
                     g.DrawImage(bitmap, e.Bounds.Left + _itemPadding + 1, e.Bounds.Top + _itemPadding + 1)
@@ -247,6 +251,8 @@ Public Class MenuIconProvider
                     ' icon, not as a glyph.
                     ControlPaint.DrawBorder3D(g, imageRect, Border3DStyle.SunkenOuter)
                 End If
+                ' Images(i) gives a new copy each time.
+                bitmap.Dispose()
             Else
                 'If we have a check (and no image)...
                 If checked Then
@@ -263,6 +269,8 @@ Public Class MenuIconProvider
                     bitmap.MakeTransparent(Color.White)
                     'Then draw it.
                     g.DrawImage(bitmap, New Rectangle(Convert.ToInt32(imageRect.X + ((imageRect.Width - graphicSize) / 2)), Convert.ToInt32(imageRect.Y + ((imageRect.Height - graphicSize) / 2)), graphicSize, graphicSize))
+                    bitgraphic.Dispose()
+                    bitmap.Dispose()
                 End If
             End If
 
@@ -271,9 +279,9 @@ Public Class MenuIconProvider
             Dim menuText As RectangleF = RectangleF.FromLTRB(e.Bounds.Left, e.Bounds.Top, e.Bounds.Right, e.Bounds.Bottom)
 
             itemSize = _imageList.ImageSize
-            ' Text starts past the icon cell: 16 wide image, padding 1 gives X = 22, and the
-            ' width shrinks by 34 to leave room on the right.
-            menuText.X = itemSize.Width + (_itemPadding * 2) + 4
+            ' Text starts past the icon cell: 16 wide image, padding 1 gives X = 22 from the item's
+            ' left edge, and the width shrinks by 34 to leave room on the right.
+            menuText.X += itemSize.Width + (_itemPadding * 2) + 4
             menuText.Width = menuText.Width - (itemSize.Width + (_itemPadding * 2) + 16)
 
             Dim txt As String = mi.Text
@@ -296,6 +304,7 @@ Public Class MenuIconProvider
                 f.Alignment = StringAlignment.Far
                 f.LineAlignment = StringAlignment.Center
                 g.DrawString(GetFriendlyShortcut(mi.Shortcut), menuFont, textBrush, menuText, f)
+                shortCutFont.Dispose()
             Else
                 'If the menu item is disabled, paint it so.
                 f.HotkeyPrefix = Drawing.Text.HotkeyPrefix.Show
@@ -307,6 +316,7 @@ Public Class MenuIconProvider
                 f.LineAlignment = StringAlignment.Center
                 ControlPaint.DrawStringDisabled(g, GetFriendlyShortcut(mi.Shortcut), menuFont, System.Drawing.SystemColors.ControlLightLight, menuText, f)
             End If
+            f.Dispose()
         Catch ex As Exception
             ' Drawing errors are only written to the debug output; the item is left partly
             ' drawn.

@@ -65,9 +65,10 @@ Class TimIconEditor
       ByVal context As System.ComponentModel.ITypeDescriptorContext) _
       As System.Drawing.Design.UITypeEditorEditStyle
 
-        ' Finding the list here is what later lets PaintValue show icons.
+        ' Finding the list here is what later lets PaintValue show icons. The editor only paints:
+        ' it offers no button, as it has no dialog of its own (the index is typed or chosen).
         FindImageList(context)
-        Return imageEditor.GetEditStyle(context)
+        Return UITypeEditorEditStyle.None
     End Function
 
 End Class
