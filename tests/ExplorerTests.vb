@@ -142,7 +142,7 @@ Public Class ExplorerTests
                                                  TestDb.Find(f, "textPasswd").Text = "pd"
                                                  TestDb.Find(f, "textRePasswd").Text = "pd"
                                                  TestDb.Find(f, "textAcctName").Text = "Visa"
-                                                 TestDb.Find(f, "textBalance").Text = "25.5"
+                                                 TestDb.Find(f, "textBalance").Text = "-25.5"
                                                  TestDb.Click(f, "Accept")
                                              End Sub), _
             onMain(Sub(f)
@@ -156,7 +156,7 @@ Public Class ExplorerTests
                        f.Close()
                    End Sub))
 
-        Assert.Equal("exdan|pd|3|Visa|0|25.5", rows("SELECT * FROM ID WHERE [UserName] = 'exdan'"))
+        Assert.Equal("exdan|pd|3|Visa|0|-25.5", rows("SELECT * FROM ID WHERE [UserName] = 'exdan'"))
         Assert.Equal("exann: Checking; exben: Checking (shared by exann); excal: Cash; exdan: Visa", strTree)
         Assert.Equal("Account: Visa (exdan)", strWindows)
         Assert.Equal("", strAfterLogout)

@@ -124,6 +124,31 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub HelpContentsHandsTheViewerTheHelpFileBesideTheProgram()
+        TestDb.Make()
+        ' touch plays the help viewer: it makes the file it is handed, where that folder exists
+        Dim strHelp As String = Path.Combine(TestDb.ProgramFolder, "BnkStatmnt.chm")
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", "touch")
+        Try
+            TestDb.Run( _
+                TestDb.CancelTrial(), _
+                TestDb.OnMain(Sub(f) TestDb.FindMenu(f, "Help", "Contents").PerformClick()), _
+                TestDb.OnMain(Sub(f)
+                                  Dim dStart As Date = Now
+                                  Do Until File.Exists(strHelp) Or Now.Subtract(dStart).TotalSeconds > 5
+                                      Threading.Thread.Sleep(100)
+                                  Loop
+                                  f.Close()
+                              End Sub))
+
+            Assert.True(File.Exists(strHelp))
+        Finally
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Nothing)
+            File.Delete(strHelp)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BackupCopiesTheDatabaseAndStoresBUPath()
         TestDb.Make()
         Dim strDir As String = Path.Combine(Path.GetTempPath(), "bs-backup-" & Guid.NewGuid.ToString("N"))

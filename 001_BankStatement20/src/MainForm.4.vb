@@ -475,7 +475,7 @@ Partial Public Class MainForm
         Me.MenuIcons.SetDrawSpecial(Me.mnuViewExplorer, True)
         Me.MenuIcons.SetImageIndex(Me.mnuViewExplorer, 16)
         Me.mnuViewExplorer.Index = 0
-        Me.mnuViewExplorer.Shortcut = System.Windows.Forms.Shortcut.CtrlE
+        Me.mnuViewExplorer.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftE
         Me.mnuViewExplorer.Text = "&Explorer"
         '
         'mnuViewNotes
@@ -948,8 +948,7 @@ Partial Public Class MainForm
         '
         'helpProvide
         '
-        Me.helpProvide.HelpNamespace = "C:\Documents and Settings\Gallalia\My Documents\Visual Studio Projects\BankStatement" & _
-            "2.0\HTML\BnkStatmnt.chm"
+        Me.helpProvide.HelpNamespace = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "BnkStatmnt.chm")
         '
         'MainForm
         '

@@ -101,7 +101,7 @@ Public Class NewAccountForm
             showError("Invalid balance entered. Please use only numbers (ie. 31.29).")
             textBalance.Focus()
             Return False
-        ElseIf Not IsNumeric(Mid(textBalance.Text, 1, 1)) And Mid(textBalance.Text, 1, 1) <> "." Then
+        ElseIf Not IsNumeric(Mid(textBalance.Text, 1, 1)) And Mid(textBalance.Text, 1, 1) <> "." And Mid(textBalance.Text, 1, 1) <> "-" Then
             textBalance.Text = Mid(textBalance.Text, 2)
         End If
 

@@ -294,6 +294,7 @@ Public Class TransForm
         With form2
             .init(Me.m_UserObject)
             .ShowDialog()
+            .Dispose()
         End With
         ' The editor may have changed the user's lists, so reload them.
         populateDesc(ADT.Globals.stringToType(cboType.Text))

@@ -156,8 +156,16 @@ Public Class UserForm
 
         If strData Is Nothing Then Exit Sub
 
+        ' A new user added in this dialog is only dropped from the new-user list.
+        Dim i As Integer, nNew As Integer = -1
+        For i = 0 To m_NewUserList.size - 1
+            If CType(m_NewUserList.getData(i), NewUserObject).username = strData Then nNew = i
+        Next
+
         If m_UserList.contains(strData) Then
             m_UserList.remove(strData)
+        ElseIf nNew >= 0 Then
+            m_NewUserList.remove(nNew)
         Else
             m_RemoveUserList.add(strData)
         End If
