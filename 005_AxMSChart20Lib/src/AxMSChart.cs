@@ -36,12 +36,12 @@ namespace AxMSChart20Lib
 		private _DMSChartEvents_KeyPressEventHandler _DMSChartEvents_KeyPressEvent = null;
 		private _DMSChartEvents_KeyDownEventHandler _DMSChartEvents_KeyDownEvent = null;
 		/// <summary>
-		/// Backing field for DblClick. EventHandler1 backs ClickEvent and EventHandler2 backs
+		/// Backing field for DblClick. clickHandlers backs ClickEvent and donePaintingHandlers backs
 		/// DonePainting.
 		/// </summary>
-		private System.EventHandler EventHandler = null;
-		private System.EventHandler EventHandler1 = null;
-		private System.EventHandler EventHandler2 = null;
+		private System.EventHandler dblClickHandlers = null;
+		private System.EventHandler clickHandlers = null;
+		private System.EventHandler donePaintingHandlers = null;
 		private _DMSChartEvents_DataUpdatedEventHandler _DMSChartEvents_DataUpdatedEvent = null;
 		private _DMSChartEvents_TitleUpdatedEventHandler _DMSChartEvents_TitleUpdatedEvent = null;
 		private _DMSChartEvents_SeriesUpdatedEventHandler _DMSChartEvents_SeriesUpdatedEvent = null;
@@ -860,15 +860,15 @@ namespace AxMSChart20Lib
 				}
 				
 				/// <summary>
-				/// DblClick, ClickEvent and DonePainting are stored in the generically named
-				/// EventHandler fields. Renaming one field means changing both its accessor and its
+				/// DblClick, ClickEvent and DonePainting are stored in plain EventHandler fields named
+				/// after them. Renaming one field means changing both its accessor and its
 				/// Raise method.
 				/// </summary>
 				public event System.EventHandler DblClick {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { EventHandler += value; }
+					add { dblClickHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { EventHandler -= value; }
+					remove { dblClickHandlers -= value; }
 				}
 				
 				/// <summary>
@@ -876,16 +876,16 @@ namespace AxMSChart20Lib
 				/// </summary>
 				public event System.EventHandler ClickEvent {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { EventHandler1 += value; }
+					add { clickHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { EventHandler1 -= value; }
+					remove { clickHandlers -= value; }
 				}
 				
 				public event System.EventHandler DonePainting {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { EventHandler2 += value; }
+					add { donePaintingHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { EventHandler2 -= value; }
+					remove { donePaintingHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_DataUpdatedEventHandler DataUpdated {
@@ -1426,35 +1426,35 @@ namespace AxMSChart20Lib
 		}
 		
 		/// <summary>
-		/// Raised through the EventHandler field, which backs the DblClick event.
+		/// Raised through dblClickHandlers, which backs the DblClick event.
 		/// </summary>
 		internal void RaiseOnDblClick(object sender, System.EventArgs e)
 		{
-			if((EventHandler != null))
+			if((dblClickHandlers != null))
 			{
-				EventHandler(sender, e);
+				dblClickHandlers(sender, e);
 			}
 		}
 		
 		/// <summary>
-		/// Raised through EventHandler1, which backs ClickEvent.
+		/// Raised through clickHandlers, which backs ClickEvent.
 		/// </summary>
 		internal void RaiseOnClickEvent(object sender, System.EventArgs e)
 		{
-			if((EventHandler1 != null))
+			if((clickHandlers != null))
 			{
-				EventHandler1(sender, e);
+				clickHandlers(sender, e);
 			}
 		}
 		
 		/// <summary>
-		/// Raised through EventHandler2, which backs DonePainting.
+		/// Raised through donePaintingHandlers, which backs DonePainting.
 		/// </summary>
 		internal void RaiseOnDonePainting(object sender, System.EventArgs e)
 		{
-			if((EventHandler2 != null))
+			if((donePaintingHandlers != null))
 			{
-				EventHandler2(sender, e);
+				donePaintingHandlers(sender, e);
 			}
 		}
 		
