@@ -495,16 +495,16 @@ namespace AxMSChart20Lib {
             ref int effect, ref short button, ref short shift, 
             ref float x, ref float y) {
             _DMSChartEvents_OLEDragDropEvent 
-                olEDragDropEvent = 
+                oleDragDropEvent = 
                 new _DMSChartEvents_OLEDragDropEvent(data,effect,
                 button,shift,x,y);
-            parent.RaiseOnOLEDragDrop(parent, olEDragDropEvent);
-            data = olEDragDropEvent.data;
-            effect = olEDragDropEvent.effect;
-            button = olEDragDropEvent.button;
-            shift = olEDragDropEvent.shift;
-            x = olEDragDropEvent.x;
-            y = olEDragDropEvent.y;        
+            parent.RaiseOnOLEDragDrop(parent, oleDragDropEvent);
+            data = oleDragDropEvent.data;
+            effect = oleDragDropEvent.effect;
+            button = oleDragDropEvent.button;
+            shift = oleDragDropEvent.shift;
+            x = oleDragDropEvent.x;
+            y = oleDragDropEvent.y;        
         }
 
         /// <summary>
@@ -515,17 +515,17 @@ namespace AxMSChart20Lib {
             ref int effect, ref short button, ref short shift,
             ref float x, ref float y, ref short state) {
             _DMSChartEvents_OLEDragOverEvent 
-                olEDragOverEvent = 
+                oleDragOverEvent = 
                 new _DMSChartEvents_OLEDragOverEvent(data,effect,
                 button,shift,x,y,state);
-            parent.RaiseOnOLEDragOver(parent, olEDragOverEvent);
-            data = olEDragOverEvent.data;
-            effect = olEDragOverEvent.effect;
-            button = olEDragOverEvent.button;
-            shift = olEDragOverEvent.shift;
-            x = olEDragOverEvent.x;
-            y = olEDragOverEvent.y;
-            state = olEDragOverEvent.state;
+            parent.RaiseOnOLEDragOver(parent, oleDragOverEvent);
+            data = oleDragOverEvent.data;
+            effect = oleDragOverEvent.effect;
+            button = oleDragOverEvent.button;
+            shift = oleDragOverEvent.shift;
+            x = oleDragOverEvent.x;
+            y = oleDragOverEvent.y;
+            state = oleDragOverEvent.state;
         }
 
         /// <summary>
@@ -533,19 +533,19 @@ namespace AxMSChart20Lib {
         /// </summary>
         public virtual void OLECompleteDrag(ref int effect) {
             _DMSChartEvents_OLECompleteDragEvent
-                olECompleteDragEvent = 
+                oleCompleteDragEvent = 
                 new _DMSChartEvents_OLECompleteDragEvent(effect);
-            parent.RaiseOnOLECompleteDrag(parent,olECompleteDragEvent);
-            effect = olECompleteDragEvent.effect;
+            parent.RaiseOnOLECompleteDrag(parent,oleCompleteDragEvent);
+            effect = oleCompleteDragEvent.effect;
         }
 
         public virtual void OLESetData(ref MSChart20Lib.DataObject data,
             ref short dataFormat) {
-            _DMSChartEvents_OLESetDataEvent olESetDataEvent =
+            _DMSChartEvents_OLESetDataEvent oleSetDataEvent =
                 new _DMSChartEvents_OLESetDataEvent(data,dataFormat);
-            parent.RaiseOnOLESetData(parent, olESetDataEvent);
-            data = olESetDataEvent.data;
-            dataFormat = olESetDataEvent.dataFormat;
+            parent.RaiseOnOLESetData(parent, oleSetDataEvent);
+            data = oleSetDataEvent.data;
+            dataFormat = oleSetDataEvent.dataFormat;
         }
 
         /// <summary>
@@ -555,12 +555,12 @@ namespace AxMSChart20Lib {
         public virtual void OLEGiveFeedback(ref int effect,
             ref bool defaultCursors) {
             _DMSChartEvents_OLEGiveFeedbackEvent
-                olEGiveFeedbackEvent = 
+                oleGiveFeedbackEvent = 
                 new _DMSChartEvents_OLEGiveFeedbackEvent(effect,
                 defaultCursors);
-            parent.RaiseOnOLEGiveFeedback(parent, olEGiveFeedbackEvent);
-            effect = olEGiveFeedbackEvent.effect;
-            defaultCursors = olEGiveFeedbackEvent.defaultCursors;
+            parent.RaiseOnOLEGiveFeedback(parent, oleGiveFeedbackEvent);
+            effect = oleGiveFeedbackEvent.effect;
+            defaultCursors = oleGiveFeedbackEvent.defaultCursors;
         }
 
         /// <summary>
@@ -568,12 +568,12 @@ namespace AxMSChart20Lib {
         /// </summary>
         public virtual void OLEStartDrag(ref MSChart20Lib.DataObject data,
             ref int allowedEffects) {
-            _DMSChartEvents_OLEStartDragEvent olEStartDragEvent = 
+            _DMSChartEvents_OLEStartDragEvent oleStartDragEvent = 
                 new _DMSChartEvents_OLEStartDragEvent(data,
                 allowedEffects);
-            parent.RaiseOnOLEStartDrag(parent, olEStartDragEvent);
-            data = olEStartDragEvent.data;
-            allowedEffects = olEStartDragEvent.allowedEffects;
+            parent.RaiseOnOLEStartDrag(parent, oleStartDragEvent);
+            data = oleStartDragEvent.data;
+            allowedEffects = oleStartDragEvent.allowedEffects;
         }
 
         #endregion
