@@ -110,7 +110,7 @@ ErrExit:
     'Removes the object at the given position
     Public Function remove(ByVal n As Integer) As Object
         'Validate the index and get the data
-        Dim pAddress As Node
+        Dim pNode As Node
         ' The range is checked on the index, so an item that holds Nothing is removed too.
         remove = getData(n)
 
@@ -135,18 +135,18 @@ ErrExit:
             m_nSize -= 1
         Else
             'Go to the node at the given position
-            Dim pTmp As Node
+            Dim pPrev As Node
             Dim i As Integer
-            pAddress = m_pHead
+            pNode = m_pHead
             For i = 1 To n
-                pTmp = pAddress
-                pAddress = pAddress.right
+                pPrev = pNode
+                pNode = pNode.right
             Next
-            ' pTmp is at n - 1 and pAddress moves to n + 1, so the node at n is skipped. For
+            ' pPrev is at n - 1 and pNode moves to n + 1, so the node at n is skipped. For
             ' example, n = 2 in [a, b, c, d] links b to d.
-            pAddress = pAddress.right
-            pTmp.right = pAddress
-            pAddress.left = pTmp
+            pNode = pNode.right
+            pPrev.right = pNode
+            pNode.left = pPrev
             m_nSize -= 1
         End If
     End Function
