@@ -128,7 +128,7 @@ Public Class MenuIconProvider
                 'add text width.
                 menuItemSize.Width += itemSize.Width
 
-                If Not thisMenu.Shortcut = 0 Then
+                If Not thisMenu.Shortcut = System.Windows.Forms.Shortcut.None Then
                     'add whitespace and shortcut width (if required).
                     menuItemSize.Width += itemGraphics.MeasureString("   " & GetFriendlyShortcut(thisMenu.Shortcut), (New System.Windows.Forms.Control).Font).Width
                 End If
@@ -274,8 +274,7 @@ Public Class MenuIconProvider
                 End If
             End If
 
-            Dim itemSpace As SizeF = g.MeasureString(mi.Text, menuFont)
-            itemSize = itemSpace.ToSize
+            itemSize = g.MeasureString(mi.Text, menuFont).ToSize
             Dim menuText As RectangleF = RectangleF.FromLTRB(e.Bounds.Left, e.Bounds.Top, e.Bounds.Right, e.Bounds.Bottom)
 
             itemSize = _imageList.ImageSize

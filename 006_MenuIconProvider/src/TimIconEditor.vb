@@ -22,11 +22,11 @@ Class TimIconEditor
 
     Private Sub FindImageList(ByVal context As ITypeDescriptorContext)
         'autodiscovery for associated ImageList
-        Dim thisControl As System.ComponentModel.Component
+        Dim thisComponent As System.ComponentModel.Component
         ' The first MenuIconProvider in the designer container supplies the list; any others
         ' are ignored.
-        For Each thisControl In context.Container.Components
-            Dim theProvider As MenuIconProvider = TryCast(thisControl, MenuIconProvider)
+        For Each thisComponent In context.Container.Components
+            Dim theProvider As MenuIconProvider = TryCast(thisComponent, MenuIconProvider)
             If Not theProvider Is Nothing Then
                 il = theProvider.IconImageList
                 Exit For
