@@ -37,33 +37,33 @@ namespace DBNamespaceLib {
         /// Every forwarding method checks its delegate for null first, so a notification with no
         /// handler attached never throws back into the caller.
         /// </summary>
-        public void OnObjectOwnerChanged(object a, string b) {
+        public void OnObjectOwnerChanged(object Object, string OwnerName) {
             if ((this.m_OnObjectOwnerChangedDelegate != null)) {
-                this.m_OnObjectOwnerChangedDelegate(a, b);
+                this.m_OnObjectOwnerChangedDelegate(Object, OwnerName);
             }
         }
         
-        public void OnObjectPropertiesChanged(object a) {
+        public void OnObjectPropertiesChanged(object Object) {
             if ((this.m_OnObjectPropertiesChangedDelegate != null)) {
-                this.m_OnObjectPropertiesChangedDelegate(a);
+                this.m_OnObjectPropertiesChangedDelegate(Object);
             }
         }
         
-        public void OnObjectRenamed(object a, string b) {
+        public void OnObjectRenamed(object Object, string Name) {
             if ((this.m_OnObjectRenamedDelegate != null)) {
-                this.m_OnObjectRenamedDelegate(a, b);
+                this.m_OnObjectRenamedDelegate(Object, Name);
             }
         }
         
-        public void OnObjectRemoved(object a) {
+        public void OnObjectRemoved(object Object) {
             if ((this.m_OnObjectRemovedDelegate != null)) {
-                this.m_OnObjectRemovedDelegate(a);
+                this.m_OnObjectRemovedDelegate(Object);
             }
         }
         
-        public void OnObjectAdded(object a) {
+        public void OnObjectAdded(object Object) {
             if ((this.m_OnObjectAddedDelegate != null)) {
-                this.m_OnObjectAddedDelegate(a);
+                this.m_OnObjectAddedDelegate(Object);
             }
         }
         
