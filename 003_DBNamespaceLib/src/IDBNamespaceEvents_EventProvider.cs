@@ -40,7 +40,7 @@ namespace DBNamespaceLib
          m_ConnectionPointContainer.FindConnectionPoint(ref tempGuid, out tempConnectionPoint);
 
          // Set member var. to the new connection point.
-         m_ConnectionPoint = (UCOMIConnectionPoint) tempConnectionPoint;
+         m_ConnectionPoint = tempConnectionPoint;
 
          // Create the array that will hold the event sink helpers.
          m_aEventSinkHelpers = new ArrayList();
