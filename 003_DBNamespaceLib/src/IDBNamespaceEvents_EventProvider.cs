@@ -70,13 +70,11 @@ namespace DBNamespaceLib
 
             // Every add advises its own sink and gets its own cookie, even for a handler that is
             // already subscribed.
-            int tempval = 0;
             // If Advise throws, the helper never reaches the list, so every entry in the list
             // holds a valid cookie. A connection point that Init obtained just before stays held
             // with an empty list.
-            m_ConnectionPoint.Advise(EventSinkHelper, out tempval);
             // The cookie is the only way Unadvise can identify this sink later.
-            EventSinkHelper.m_dwCookie = tempval;
+            m_ConnectionPoint.Advise(EventSinkHelper, out EventSinkHelper.m_dwCookie);
 
             EventSinkHelper.m_OnObjectOwnerChangedDelegate = value;
 
@@ -167,9 +165,7 @@ namespace DBNamespaceLib
             // Create an instance of the sink helper.
             IDBNamespaceEvents_SinkHelper EventSinkHelper = new IDBNamespaceEvents_SinkHelper();
 
-            int tempval = 0;
-            m_ConnectionPoint.Advise(EventSinkHelper, out tempval);
-            EventSinkHelper.m_dwCookie = tempval;
+            m_ConnectionPoint.Advise(EventSinkHelper, out EventSinkHelper.m_dwCookie);
 
             EventSinkHelper.m_OnObjectPropertiesChangedDelegate = value;
 
@@ -247,9 +243,7 @@ namespace DBNamespaceLib
             // Create an instance of the sink helper.
             IDBNamespaceEvents_SinkHelper EventSinkHelper = new IDBNamespaceEvents_SinkHelper();
 
-            int tempval = 0;
-            m_ConnectionPoint.Advise(EventSinkHelper, out tempval);
-            EventSinkHelper.m_dwCookie = tempval;
+            m_ConnectionPoint.Advise(EventSinkHelper, out EventSinkHelper.m_dwCookie);
 
             EventSinkHelper.m_OnObjectRenamedDelegate = value;
 
@@ -327,9 +321,7 @@ namespace DBNamespaceLib
             // Create an instance of the sink helper.
             IDBNamespaceEvents_SinkHelper EventSinkHelper = new IDBNamespaceEvents_SinkHelper();
 
-            int tempval = 0;
-            m_ConnectionPoint.Advise(EventSinkHelper, out tempval);
-            EventSinkHelper.m_dwCookie = tempval;
+            m_ConnectionPoint.Advise(EventSinkHelper, out EventSinkHelper.m_dwCookie);
 
             EventSinkHelper.m_OnObjectRemovedDelegate = value;
 
@@ -407,9 +399,7 @@ namespace DBNamespaceLib
             // Create an instance of the sink helper.
             IDBNamespaceEvents_SinkHelper EventSinkHelper = new IDBNamespaceEvents_SinkHelper();
 
-            int tempval = 0;
-            m_ConnectionPoint.Advise(EventSinkHelper, out tempval);
-            EventSinkHelper.m_dwCookie = tempval;
+            m_ConnectionPoint.Advise(EventSinkHelper, out EventSinkHelper.m_dwCookie);
 
             EventSinkHelper.m_OnObjectAddedDelegate = value;
 
@@ -487,9 +477,7 @@ namespace DBNamespaceLib
             // Create an instance of the sink helper.
             IDBNamespaceEvents_SinkHelper EventSinkHelper = new IDBNamespaceEvents_SinkHelper();
 
-            int tempval = 0;
-            m_ConnectionPoint.Advise(EventSinkHelper, out tempval);
-            EventSinkHelper.m_dwCookie = tempval;
+            m_ConnectionPoint.Advise(EventSinkHelper, out EventSinkHelper.m_dwCookie);
 
             EventSinkHelper.m_EndNotificationProcessDelegate = value;
 
@@ -567,9 +555,7 @@ namespace DBNamespaceLib
             // Create an instance of the sink helper.
             IDBNamespaceEvents_SinkHelper EventSinkHelper = new IDBNamespaceEvents_SinkHelper();
 
-            int tempval = 0;
-            m_ConnectionPoint.Advise(EventSinkHelper, out tempval);
-            EventSinkHelper.m_dwCookie = tempval;
+            m_ConnectionPoint.Advise(EventSinkHelper, out EventSinkHelper.m_dwCookie);
 
             EventSinkHelper.m_BeginNotificationProcessDelegate = value;
 
