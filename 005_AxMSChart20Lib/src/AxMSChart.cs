@@ -29,12 +29,12 @@ namespace AxMSChart20Lib
 		/// </summary>
 		private msdatasrc.DataSource axDataSource = null;
 
-		private _DMSChartEvents_MouseUpEventHandler _DMSChartEvents_MouseUpEvent = null;
-		private _DMSChartEvents_MouseMoveEventHandler _DMSChartEvents_MouseMoveEvent = null;
-		private _DMSChartEvents_MouseDownEventHandler _DMSChartEvents_MouseDownEvent = null;
-		private _DMSChartEvents_KeyUpEventHandler _DMSChartEvents_KeyUpEvent = null;
-		private _DMSChartEvents_KeyPressEventHandler _DMSChartEvents_KeyPressEvent = null;
-		private _DMSChartEvents_KeyDownEventHandler _DMSChartEvents_KeyDownEvent = null;
+		private _DMSChartEvents_MouseUpEventHandler mouseUpHandlers = null;
+		private _DMSChartEvents_MouseMoveEventHandler mouseMoveHandlers = null;
+		private _DMSChartEvents_MouseDownEventHandler mouseDownHandlers = null;
+		private _DMSChartEvents_KeyUpEventHandler keyUpHandlers = null;
+		private _DMSChartEvents_KeyPressEventHandler keyPressHandlers = null;
+		private _DMSChartEvents_KeyDownEventHandler keyDownHandlers = null;
 		/// <summary>
 		/// Backing field for DblClick. clickHandlers backs ClickEvent and donePaintingHandlers backs
 		/// DonePainting.
@@ -42,46 +42,46 @@ namespace AxMSChart20Lib
 		private System.EventHandler dblClickHandlers = null;
 		private System.EventHandler clickHandlers = null;
 		private System.EventHandler donePaintingHandlers = null;
-		private _DMSChartEvents_DataUpdatedEventHandler _DMSChartEvents_DataUpdatedEvent = null;
-		private _DMSChartEvents_TitleUpdatedEventHandler _DMSChartEvents_TitleUpdatedEvent = null;
-		private _DMSChartEvents_SeriesUpdatedEventHandler _DMSChartEvents_SeriesUpdatedEvent = null;
-		private _DMSChartEvents_PointLabelUpdatedEventHandler _DMSChartEvents_PointLabelUpdatedEvent = null;
-		private _DMSChartEvents_PointUpdatedEventHandler _DMSChartEvents_PointUpdatedEvent = null;
-		private _DMSChartEvents_PlotUpdatedEventHandler _DMSChartEvents_PlotUpdatedEvent = null;
-		private _DMSChartEvents_LegendUpdatedEventHandler _DMSChartEvents_LegendUpdatedEvent = null;
-		private _DMSChartEvents_FootnoteUpdatedEventHandler _DMSChartEvents_FootnoteUpdatedEvent = null;
-		private _DMSChartEvents_ChartUpdatedEventHandler _DMSChartEvents_ChartUpdatedEvent = null;
-		private _DMSChartEvents_AxisTitleUpdatedEventHandler _DMSChartEvents_AxisTitleUpdatedEvent = null;
-		private _DMSChartEvents_AxisLabelUpdatedEventHandler _DMSChartEvents_AxisLabelUpdatedEvent = null;
-		private _DMSChartEvents_AxisUpdatedEventHandler _DMSChartEvents_AxisUpdatedEvent = null;
-		private _DMSChartEvents_SeriesActivatedEventHandler _DMSChartEvents_SeriesActivatedEvent = null;
-		private _DMSChartEvents_PointLabelActivatedEventHandler _DMSChartEvents_PointLabelActivatedEvent = null;
-		private _DMSChartEvents_PointActivatedEventHandler _DMSChartEvents_PointActivatedEvent = null;
-		private _DMSChartEvents_AxisTitleActivatedEventHandler _DMSChartEvents_AxisTitleActivatedEvent = null;
-		private _DMSChartEvents_AxisLabelActivatedEventHandler _DMSChartEvents_AxisLabelActivatedEvent = null;
-		private _DMSChartEvents_AxisActivatedEventHandler _DMSChartEvents_AxisActivatedEvent = null;
-		private _DMSChartEvents_PlotActivatedEventHandler _DMSChartEvents_PlotActivatedEvent = null;
-		private _DMSChartEvents_LegendActivatedEventHandler _DMSChartEvents_LegendActivatedEvent = null;
-		private _DMSChartEvents_FootnoteActivatedEventHandler _DMSChartEvents_FootnoteActivatedEvent = null;
-		private _DMSChartEvents_TitleActivatedEventHandler _DMSChartEvents_TitleActivatedEvent = null;
-		private _DMSChartEvents_ChartActivatedEventHandler _DMSChartEvents_ChartActivatedEvent = null;
-		private _DMSChartEvents_SeriesSelectedEventHandler _DMSChartEvents_SeriesSelectedEvent = null;
-		private _DMSChartEvents_PointLabelSelectedEventHandler _DMSChartEvents_PointLabelSelectedEvent = null;
-		private _DMSChartEvents_PointSelectedEventHandler _DMSChartEvents_PointSelectedEvent = null;
-		private _DMSChartEvents_AxisTitleSelectedEventHandler _DMSChartEvents_AxisTitleSelectedEvent = null;
-		private _DMSChartEvents_AxisLabelSelectedEventHandler _DMSChartEvents_AxisLabelSelectedEvent = null;
-		private _DMSChartEvents_AxisSelectedEventHandler _DMSChartEvents_AxisSelectedEvent = null;
-		private _DMSChartEvents_PlotSelectedEventHandler _DMSChartEvents_PlotSelectedEvent = null;
-		private _DMSChartEvents_LegendSelectedEventHandler _DMSChartEvents_LegendSelectedEvent = null;
-		private _DMSChartEvents_FootnoteSelectedEventHandler _DMSChartEvents_FootnoteSelectedEvent = null;
-		private _DMSChartEvents_TitleSelectedEventHandler _DMSChartEvents_TitleSelectedEvent = null;
-		private _DMSChartEvents_ChartSelectedEventHandler _DMSChartEvents_ChartSelectedEvent = null;
-		private _DMSChartEvents_OLEDragDropEventHandler _DMSChartEvents_OLEDragDropEvent = null;
-		private _DMSChartEvents_OLEDragOverEventHandler _DMSChartEvents_OLEDragOverEvent = null;
-		private _DMSChartEvents_OLECompleteDragEventHandler _DMSChartEvents_OLECompleteDragEvent = null;
-		private _DMSChartEvents_OLESetDataEventHandler _DMSChartEvents_OLESetDataEvent = null;
-		private _DMSChartEvents_OLEGiveFeedbackEventHandler _DMSChartEvents_OLEGiveFeedbackEvent = null;
-		private _DMSChartEvents_OLEStartDragEventHandler _DMSChartEvents_OLEStartDragEvent = null;
+		private _DMSChartEvents_DataUpdatedEventHandler dataUpdatedHandlers = null;
+		private _DMSChartEvents_TitleUpdatedEventHandler titleUpdatedHandlers = null;
+		private _DMSChartEvents_SeriesUpdatedEventHandler seriesUpdatedHandlers = null;
+		private _DMSChartEvents_PointLabelUpdatedEventHandler pointLabelUpdatedHandlers = null;
+		private _DMSChartEvents_PointUpdatedEventHandler pointUpdatedHandlers = null;
+		private _DMSChartEvents_PlotUpdatedEventHandler plotUpdatedHandlers = null;
+		private _DMSChartEvents_LegendUpdatedEventHandler legendUpdatedHandlers = null;
+		private _DMSChartEvents_FootnoteUpdatedEventHandler footnoteUpdatedHandlers = null;
+		private _DMSChartEvents_ChartUpdatedEventHandler chartUpdatedHandlers = null;
+		private _DMSChartEvents_AxisTitleUpdatedEventHandler axisTitleUpdatedHandlers = null;
+		private _DMSChartEvents_AxisLabelUpdatedEventHandler axisLabelUpdatedHandlers = null;
+		private _DMSChartEvents_AxisUpdatedEventHandler axisUpdatedHandlers = null;
+		private _DMSChartEvents_SeriesActivatedEventHandler seriesActivatedHandlers = null;
+		private _DMSChartEvents_PointLabelActivatedEventHandler pointLabelActivatedHandlers = null;
+		private _DMSChartEvents_PointActivatedEventHandler pointActivatedHandlers = null;
+		private _DMSChartEvents_AxisTitleActivatedEventHandler axisTitleActivatedHandlers = null;
+		private _DMSChartEvents_AxisLabelActivatedEventHandler axisLabelActivatedHandlers = null;
+		private _DMSChartEvents_AxisActivatedEventHandler axisActivatedHandlers = null;
+		private _DMSChartEvents_PlotActivatedEventHandler plotActivatedHandlers = null;
+		private _DMSChartEvents_LegendActivatedEventHandler legendActivatedHandlers = null;
+		private _DMSChartEvents_FootnoteActivatedEventHandler footnoteActivatedHandlers = null;
+		private _DMSChartEvents_TitleActivatedEventHandler titleActivatedHandlers = null;
+		private _DMSChartEvents_ChartActivatedEventHandler chartActivatedHandlers = null;
+		private _DMSChartEvents_SeriesSelectedEventHandler seriesSelectedHandlers = null;
+		private _DMSChartEvents_PointLabelSelectedEventHandler pointLabelSelectedHandlers = null;
+		private _DMSChartEvents_PointSelectedEventHandler pointSelectedHandlers = null;
+		private _DMSChartEvents_AxisTitleSelectedEventHandler axisTitleSelectedHandlers = null;
+		private _DMSChartEvents_AxisLabelSelectedEventHandler axisLabelSelectedHandlers = null;
+		private _DMSChartEvents_AxisSelectedEventHandler axisSelectedHandlers = null;
+		private _DMSChartEvents_PlotSelectedEventHandler plotSelectedHandlers = null;
+		private _DMSChartEvents_LegendSelectedEventHandler legendSelectedHandlers = null;
+		private _DMSChartEvents_FootnoteSelectedEventHandler footnoteSelectedHandlers = null;
+		private _DMSChartEvents_TitleSelectedEventHandler titleSelectedHandlers = null;
+		private _DMSChartEvents_ChartSelectedEventHandler chartSelectedHandlers = null;
+		private _DMSChartEvents_OLEDragDropEventHandler oleDragDropHandlers = null;
+		private _DMSChartEvents_OLEDragOverEventHandler oleDragOverHandlers = null;
+		private _DMSChartEvents_OLECompleteDragEventHandler oleCompleteDragHandlers = null;
+		private _DMSChartEvents_OLESetDataEventHandler oleSetDataHandlers = null;
+		private _DMSChartEvents_OLEGiveFeedbackEventHandler oleGiveFeedbackHandlers = null;
+		private _DMSChartEvents_OLEStartDragEventHandler oleStartDragHandlers = null;
 		/// <summary>
 		/// The class ID passed to the base must match the ClsidAttribute on the class, so that
 		/// AxHost creates this control.
@@ -819,44 +819,44 @@ namespace AxMSChart20Lib
 					// Synchronized locks on this instance, so adds and removes from different
 					// threads do not lose handlers.
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_MouseUpEvent += value; }
+					add { mouseUpHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_MouseUpEvent -= value; }
+					remove { mouseUpHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_MouseMoveEventHandler MouseMoveEvent {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_MouseMoveEvent += value; }
+					add { mouseMoveHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_MouseMoveEvent -= value; }
+					remove { mouseMoveHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_MouseDownEventHandler MouseDownEvent {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_MouseDownEvent += value; }
+					add { mouseDownHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_MouseDownEvent -= value; }
+					remove { mouseDownHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_KeyUpEventHandler KeyUpEvent {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_KeyUpEvent += value; }
+					add { keyUpHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_KeyUpEvent -= value; }
+					remove { keyUpHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_KeyPressEventHandler KeyPressEvent {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_KeyPressEvent += value; }
+					add { keyPressHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_KeyPressEvent -= value; }
+					remove { keyPressHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_KeyDownEventHandler KeyDownEvent {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_KeyDownEvent += value; }
+					add { keyDownHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_KeyDownEvent -= value; }
+					remove { keyDownHandlers -= value; }
 				}
 				
 				/// <summary>
@@ -890,282 +890,282 @@ namespace AxMSChart20Lib
 				
 				public event _DMSChartEvents_DataUpdatedEventHandler DataUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_DataUpdatedEvent += value; }
+					add { dataUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_DataUpdatedEvent -= value; }
+					remove { dataUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_TitleUpdatedEventHandler TitleUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_TitleUpdatedEvent += value; }
+					add { titleUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_TitleUpdatedEvent -= value; }
+					remove { titleUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_SeriesUpdatedEventHandler SeriesUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_SeriesUpdatedEvent += value; }
+					add { seriesUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_SeriesUpdatedEvent -= value; }
+					remove { seriesUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PointLabelUpdatedEventHandler PointLabelUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PointLabelUpdatedEvent += value; }
+					add { pointLabelUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PointLabelUpdatedEvent -= value; }
+					remove { pointLabelUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PointUpdatedEventHandler PointUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PointUpdatedEvent += value; }
+					add { pointUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PointUpdatedEvent -= value; }
+					remove { pointUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PlotUpdatedEventHandler PlotUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PlotUpdatedEvent += value; }
+					add { plotUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PlotUpdatedEvent -= value; }
+					remove { plotUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_LegendUpdatedEventHandler LegendUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_LegendUpdatedEvent += value; }
+					add { legendUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_LegendUpdatedEvent -= value; }
+					remove { legendUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_FootnoteUpdatedEventHandler FootnoteUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_FootnoteUpdatedEvent += value; }
+					add { footnoteUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_FootnoteUpdatedEvent -= value; }
+					remove { footnoteUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_ChartUpdatedEventHandler ChartUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_ChartUpdatedEvent += value; }
+					add { chartUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_ChartUpdatedEvent -= value; }
+					remove { chartUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisTitleUpdatedEventHandler AxisTitleUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisTitleUpdatedEvent += value; }
+					add { axisTitleUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisTitleUpdatedEvent -= value; }
+					remove { axisTitleUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisLabelUpdatedEventHandler AxisLabelUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisLabelUpdatedEvent += value; }
+					add { axisLabelUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisLabelUpdatedEvent -= value; }
+					remove { axisLabelUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisUpdatedEventHandler AxisUpdated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisUpdatedEvent += value; }
+					add { axisUpdatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisUpdatedEvent -= value; }
+					remove { axisUpdatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_SeriesActivatedEventHandler SeriesActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_SeriesActivatedEvent += value; }
+					add { seriesActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_SeriesActivatedEvent -= value; }
+					remove { seriesActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PointLabelActivatedEventHandler PointLabelActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PointLabelActivatedEvent += value; }
+					add { pointLabelActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PointLabelActivatedEvent -= value; }
+					remove { pointLabelActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PointActivatedEventHandler PointActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PointActivatedEvent += value; }
+					add { pointActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PointActivatedEvent -= value; }
+					remove { pointActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisTitleActivatedEventHandler AxisTitleActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisTitleActivatedEvent += value; }
+					add { axisTitleActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisTitleActivatedEvent -= value; }
+					remove { axisTitleActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisLabelActivatedEventHandler AxisLabelActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisLabelActivatedEvent += value; }
+					add { axisLabelActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisLabelActivatedEvent -= value; }
+					remove { axisLabelActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisActivatedEventHandler AxisActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisActivatedEvent += value; }
+					add { axisActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisActivatedEvent -= value; }
+					remove { axisActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PlotActivatedEventHandler PlotActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PlotActivatedEvent += value; }
+					add { plotActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PlotActivatedEvent -= value; }
+					remove { plotActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_LegendActivatedEventHandler LegendActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_LegendActivatedEvent += value; }
+					add { legendActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_LegendActivatedEvent -= value; }
+					remove { legendActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_FootnoteActivatedEventHandler FootnoteActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_FootnoteActivatedEvent += value; }
+					add { footnoteActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_FootnoteActivatedEvent -= value; }
+					remove { footnoteActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_TitleActivatedEventHandler TitleActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_TitleActivatedEvent += value; }
+					add { titleActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_TitleActivatedEvent -= value; }
+					remove { titleActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_ChartActivatedEventHandler ChartActivated {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_ChartActivatedEvent += value; }
+					add { chartActivatedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_ChartActivatedEvent -= value; }
+					remove { chartActivatedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_SeriesSelectedEventHandler SeriesSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_SeriesSelectedEvent += value; }
+					add { seriesSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_SeriesSelectedEvent -= value; }
+					remove { seriesSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PointLabelSelectedEventHandler PointLabelSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PointLabelSelectedEvent += value; }
+					add { pointLabelSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PointLabelSelectedEvent -= value; }
+					remove { pointLabelSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PointSelectedEventHandler PointSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PointSelectedEvent += value; }
+					add { pointSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PointSelectedEvent -= value; }
+					remove { pointSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisTitleSelectedEventHandler AxisTitleSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisTitleSelectedEvent += value; }
+					add { axisTitleSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisTitleSelectedEvent -= value; }
+					remove { axisTitleSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisLabelSelectedEventHandler AxisLabelSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisLabelSelectedEvent += value; }
+					add { axisLabelSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisLabelSelectedEvent -= value; }
+					remove { axisLabelSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_AxisSelectedEventHandler AxisSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_AxisSelectedEvent += value; }
+					add { axisSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_AxisSelectedEvent -= value; }
+					remove { axisSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_PlotSelectedEventHandler PlotSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_PlotSelectedEvent += value; }
+					add { plotSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_PlotSelectedEvent -= value; }
+					remove { plotSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_LegendSelectedEventHandler LegendSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_LegendSelectedEvent += value; }
+					add { legendSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_LegendSelectedEvent -= value; }
+					remove { legendSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_FootnoteSelectedEventHandler FootnoteSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_FootnoteSelectedEvent += value; }
+					add { footnoteSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_FootnoteSelectedEvent -= value; }
+					remove { footnoteSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_TitleSelectedEventHandler TitleSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_TitleSelectedEvent += value; }
+					add { titleSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_TitleSelectedEvent -= value; }
+					remove { titleSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_ChartSelectedEventHandler ChartSelected {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_ChartSelectedEvent += value; }
+					add { chartSelectedHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_ChartSelectedEvent -= value; }
+					remove { chartSelectedHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_OLEDragDropEventHandler OLEDragDrop {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_OLEDragDropEvent += value; }
+					add { oleDragDropHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_OLEDragDropEvent -= value; }
+					remove { oleDragDropHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_OLEDragOverEventHandler OLEDragOver {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_OLEDragOverEvent += value; }
+					add { oleDragOverHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_OLEDragOverEvent -= value; }
+					remove { oleDragOverHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_OLECompleteDragEventHandler OLECompleteDrag {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_OLECompleteDragEvent += value; }
+					add { oleCompleteDragHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_OLECompleteDragEvent -= value; }
+					remove { oleCompleteDragHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_OLESetDataEventHandler OLESetData {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_OLESetDataEvent += value; }
+					add { oleSetDataHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_OLESetDataEvent -= value; }
+					remove { oleSetDataHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_OLEGiveFeedbackEventHandler OLEGiveFeedback {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_OLEGiveFeedbackEvent += value; }
+					add { oleGiveFeedbackHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_OLEGiveFeedbackEvent -= value; }
+					remove { oleGiveFeedbackHandlers -= value; }
 				}
 				
 				public event _DMSChartEvents_OLEStartDragEventHandler OLEStartDrag {
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					add { _DMSChartEvents_OLEStartDragEvent += value; }
+					add { oleStartDragHandlers += value; }
 					[MethodImpl(MethodImplOptions.Synchronized)]
-					remove { _DMSChartEvents_OLEStartDragEvent -= value; }
+					remove { oleStartDragHandlers -= value; }
 				}
 
         #endregion
@@ -1379,49 +1379,49 @@ namespace AxMSChart20Lib
 		{
 			// The null check skips raising when no handler is attached. The field is read twice
 			// without a lock, unlike the synchronized add and remove.
-			if((_DMSChartEvents_MouseUpEvent != null))
+			if((mouseUpHandlers != null))
 			{
-				_DMSChartEvents_MouseUpEvent(sender, e);
+				mouseUpHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnMouseMoveEvent(object sender, _DMSChartEvents_MouseMoveEvent e)
 		{
-			if((_DMSChartEvents_MouseMoveEvent != null))
+			if((mouseMoveHandlers != null))
 			{
-				_DMSChartEvents_MouseMoveEvent(sender, e);
+				mouseMoveHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnMouseDownEvent(object sender, _DMSChartEvents_MouseDownEvent e)
 		{
-			if((_DMSChartEvents_MouseDownEvent != null))
+			if((mouseDownHandlers != null))
 			{
-				_DMSChartEvents_MouseDownEvent(sender, e);
+				mouseDownHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnKeyUpEvent(object sender, _DMSChartEvents_KeyUpEvent e)
 		{
-			if((_DMSChartEvents_KeyUpEvent != null))
+			if((keyUpHandlers != null))
 			{
-				_DMSChartEvents_KeyUpEvent(sender, e);
+				keyUpHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnKeyPressEvent(object sender, _DMSChartEvents_KeyPressEvent e)
 		{
-			if((_DMSChartEvents_KeyPressEvent != null))
+			if((keyPressHandlers != null))
 			{
-				_DMSChartEvents_KeyPressEvent(sender, e);
+				keyPressHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnKeyDownEvent(object sender, _DMSChartEvents_KeyDownEvent e)
 		{
-			if((_DMSChartEvents_KeyDownEvent != null))
+			if((keyDownHandlers != null))
 			{
-				_DMSChartEvents_KeyDownEvent(sender, e);
+				keyDownHandlers(sender, e);
 			}
 		}
 		
@@ -1460,321 +1460,321 @@ namespace AxMSChart20Lib
 		
 		internal void RaiseOnDataUpdated(object sender, _DMSChartEvents_DataUpdatedEvent e)
 		{
-			if((_DMSChartEvents_DataUpdatedEvent != null))
+			if((dataUpdatedHandlers != null))
 			{
-				_DMSChartEvents_DataUpdatedEvent(sender, e);
+				dataUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnTitleUpdated(object sender, _DMSChartEvents_TitleUpdatedEvent e)
 		{
-			if((_DMSChartEvents_TitleUpdatedEvent != null))
+			if((titleUpdatedHandlers != null))
 			{
-				_DMSChartEvents_TitleUpdatedEvent(sender, e);
+				titleUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnSeriesUpdated(object sender, _DMSChartEvents_SeriesUpdatedEvent e)
 		{
-			if((_DMSChartEvents_SeriesUpdatedEvent != null))
+			if((seriesUpdatedHandlers != null))
 			{
-				_DMSChartEvents_SeriesUpdatedEvent(sender, e);
+				seriesUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPointLabelUpdated(object sender, _DMSChartEvents_PointLabelUpdatedEvent e)
 		{
-			if((_DMSChartEvents_PointLabelUpdatedEvent != null))
+			if((pointLabelUpdatedHandlers != null))
 			{
-				_DMSChartEvents_PointLabelUpdatedEvent(sender, e);
+				pointLabelUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPointUpdated(object sender, _DMSChartEvents_PointUpdatedEvent e)
 		{
-			if((_DMSChartEvents_PointUpdatedEvent != null))
+			if((pointUpdatedHandlers != null))
 			{
-				_DMSChartEvents_PointUpdatedEvent(sender, e);
+				pointUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPlotUpdated(object sender, _DMSChartEvents_PlotUpdatedEvent e)
 		{
-			if((_DMSChartEvents_PlotUpdatedEvent != null))
+			if((plotUpdatedHandlers != null))
 			{
-				_DMSChartEvents_PlotUpdatedEvent(sender, e);
+				plotUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnLegendUpdated(object sender, _DMSChartEvents_LegendUpdatedEvent e)
 		{
-			if((_DMSChartEvents_LegendUpdatedEvent != null))
+			if((legendUpdatedHandlers != null))
 			{
-				_DMSChartEvents_LegendUpdatedEvent(sender, e);
+				legendUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnFootnoteUpdated(object sender, _DMSChartEvents_FootnoteUpdatedEvent e)
 		{
-			if((_DMSChartEvents_FootnoteUpdatedEvent != null))
+			if((footnoteUpdatedHandlers != null))
 			{
-				_DMSChartEvents_FootnoteUpdatedEvent(sender, e);
+				footnoteUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnChartUpdated(object sender, _DMSChartEvents_ChartUpdatedEvent e)
 		{
-			if((_DMSChartEvents_ChartUpdatedEvent != null))
+			if((chartUpdatedHandlers != null))
 			{
-				_DMSChartEvents_ChartUpdatedEvent(sender, e);
+				chartUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisTitleUpdated(object sender, _DMSChartEvents_AxisTitleUpdatedEvent e)
 		{
-			if((_DMSChartEvents_AxisTitleUpdatedEvent != null))
+			if((axisTitleUpdatedHandlers != null))
 			{
-				_DMSChartEvents_AxisTitleUpdatedEvent(sender, e);
+				axisTitleUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisLabelUpdated(object sender, _DMSChartEvents_AxisLabelUpdatedEvent e)
 		{
-			if((_DMSChartEvents_AxisLabelUpdatedEvent != null))
+			if((axisLabelUpdatedHandlers != null))
 			{
-				_DMSChartEvents_AxisLabelUpdatedEvent(sender, e);
+				axisLabelUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisUpdated(object sender, _DMSChartEvents_AxisUpdatedEvent e)
 		{
-			if((_DMSChartEvents_AxisUpdatedEvent != null))
+			if((axisUpdatedHandlers != null))
 			{
-				_DMSChartEvents_AxisUpdatedEvent(sender, e);
+				axisUpdatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnSeriesActivated(object sender, _DMSChartEvents_SeriesActivatedEvent e)
 		{
-			if((_DMSChartEvents_SeriesActivatedEvent != null))
+			if((seriesActivatedHandlers != null))
 			{
-				_DMSChartEvents_SeriesActivatedEvent(sender, e);
+				seriesActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPointLabelActivated(object sender, _DMSChartEvents_PointLabelActivatedEvent e)
 		{
-			if((_DMSChartEvents_PointLabelActivatedEvent != null))
+			if((pointLabelActivatedHandlers != null))
 			{
-				_DMSChartEvents_PointLabelActivatedEvent(sender, e);
+				pointLabelActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPointActivated(object sender, _DMSChartEvents_PointActivatedEvent e)
 		{
-			if((_DMSChartEvents_PointActivatedEvent != null))
+			if((pointActivatedHandlers != null))
 			{
-				_DMSChartEvents_PointActivatedEvent(sender, e);
+				pointActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisTitleActivated(object sender, _DMSChartEvents_AxisTitleActivatedEvent e)
 		{
-			if((_DMSChartEvents_AxisTitleActivatedEvent != null))
+			if((axisTitleActivatedHandlers != null))
 			{
-				_DMSChartEvents_AxisTitleActivatedEvent(sender, e);
+				axisTitleActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisLabelActivated(object sender, _DMSChartEvents_AxisLabelActivatedEvent e)
 		{
-			if((_DMSChartEvents_AxisLabelActivatedEvent != null))
+			if((axisLabelActivatedHandlers != null))
 			{
-				_DMSChartEvents_AxisLabelActivatedEvent(sender, e);
+				axisLabelActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisActivated(object sender, _DMSChartEvents_AxisActivatedEvent e)
 		{
-			if((_DMSChartEvents_AxisActivatedEvent != null))
+			if((axisActivatedHandlers != null))
 			{
-				_DMSChartEvents_AxisActivatedEvent(sender, e);
+				axisActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPlotActivated(object sender, _DMSChartEvents_PlotActivatedEvent e)
 		{
-			if((_DMSChartEvents_PlotActivatedEvent != null))
+			if((plotActivatedHandlers != null))
 			{
-				_DMSChartEvents_PlotActivatedEvent(sender, e);
+				plotActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnLegendActivated(object sender, _DMSChartEvents_LegendActivatedEvent e)
 		{
-			if((_DMSChartEvents_LegendActivatedEvent != null))
+			if((legendActivatedHandlers != null))
 			{
-				_DMSChartEvents_LegendActivatedEvent(sender, e);
+				legendActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnFootnoteActivated(object sender, _DMSChartEvents_FootnoteActivatedEvent e)
 		{
-			if((_DMSChartEvents_FootnoteActivatedEvent != null))
+			if((footnoteActivatedHandlers != null))
 			{
-				_DMSChartEvents_FootnoteActivatedEvent(sender, e);
+				footnoteActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnTitleActivated(object sender, _DMSChartEvents_TitleActivatedEvent e)
 		{
-			if((_DMSChartEvents_TitleActivatedEvent != null))
+			if((titleActivatedHandlers != null))
 			{
-				_DMSChartEvents_TitleActivatedEvent(sender, e);
+				titleActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnChartActivated(object sender, _DMSChartEvents_ChartActivatedEvent e)
 		{
-			if((_DMSChartEvents_ChartActivatedEvent != null))
+			if((chartActivatedHandlers != null))
 			{
-				_DMSChartEvents_ChartActivatedEvent(sender, e);
+				chartActivatedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnSeriesSelected(object sender, _DMSChartEvents_SeriesSelectedEvent e)
 		{
-			if((_DMSChartEvents_SeriesSelectedEvent != null))
+			if((seriesSelectedHandlers != null))
 			{
-				_DMSChartEvents_SeriesSelectedEvent(sender, e);
+				seriesSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPointLabelSelected(object sender, _DMSChartEvents_PointLabelSelectedEvent e)
 		{
-			if((_DMSChartEvents_PointLabelSelectedEvent != null))
+			if((pointLabelSelectedHandlers != null))
 			{
-				_DMSChartEvents_PointLabelSelectedEvent(sender, e);
+				pointLabelSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPointSelected(object sender, _DMSChartEvents_PointSelectedEvent e)
 		{
-			if((_DMSChartEvents_PointSelectedEvent != null))
+			if((pointSelectedHandlers != null))
 			{
-				_DMSChartEvents_PointSelectedEvent(sender, e);
+				pointSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisTitleSelected(object sender, _DMSChartEvents_AxisTitleSelectedEvent e)
 		{
-			if((_DMSChartEvents_AxisTitleSelectedEvent != null))
+			if((axisTitleSelectedHandlers != null))
 			{
-				_DMSChartEvents_AxisTitleSelectedEvent(sender, e);
+				axisTitleSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisLabelSelected(object sender, _DMSChartEvents_AxisLabelSelectedEvent e)
 		{
-			if((_DMSChartEvents_AxisLabelSelectedEvent != null))
+			if((axisLabelSelectedHandlers != null))
 			{
-				_DMSChartEvents_AxisLabelSelectedEvent(sender, e);
+				axisLabelSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnAxisSelected(object sender, _DMSChartEvents_AxisSelectedEvent e)
 		{
-			if((_DMSChartEvents_AxisSelectedEvent != null))
+			if((axisSelectedHandlers != null))
 			{
-				_DMSChartEvents_AxisSelectedEvent(sender, e);
+				axisSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnPlotSelected(object sender, _DMSChartEvents_PlotSelectedEvent e)
 		{
-			if((_DMSChartEvents_PlotSelectedEvent != null))
+			if((plotSelectedHandlers != null))
 			{
-				_DMSChartEvents_PlotSelectedEvent(sender, e);
+				plotSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnLegendSelected(object sender, _DMSChartEvents_LegendSelectedEvent e)
 		{
-			if((_DMSChartEvents_LegendSelectedEvent != null))
+			if((legendSelectedHandlers != null))
 			{
-				_DMSChartEvents_LegendSelectedEvent(sender, e);
+				legendSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnFootnoteSelected(object sender, _DMSChartEvents_FootnoteSelectedEvent e)
 		{
-			if((_DMSChartEvents_FootnoteSelectedEvent != null))
+			if((footnoteSelectedHandlers != null))
 			{
-				_DMSChartEvents_FootnoteSelectedEvent(sender, e);
+				footnoteSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnTitleSelected(object sender, _DMSChartEvents_TitleSelectedEvent e)
 		{
-			if((_DMSChartEvents_TitleSelectedEvent != null))
+			if((titleSelectedHandlers != null))
 			{
-				_DMSChartEvents_TitleSelectedEvent(sender, e);
+				titleSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnChartSelected(object sender, _DMSChartEvents_ChartSelectedEvent e)
 		{
-			if((_DMSChartEvents_ChartSelectedEvent != null))
+			if((chartSelectedHandlers != null))
 			{
-				_DMSChartEvents_ChartSelectedEvent(sender, e);
+				chartSelectedHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnOLEDragDrop(object sender, _DMSChartEvents_OLEDragDropEvent e)
 		{
-			if((_DMSChartEvents_OLEDragDropEvent != null))
+			if((oleDragDropHandlers != null))
 			{
-				_DMSChartEvents_OLEDragDropEvent(sender, e);
+				oleDragDropHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnOLEDragOver(object sender, _DMSChartEvents_OLEDragOverEvent e)
 		{
-			if((_DMSChartEvents_OLEDragOverEvent != null))
+			if((oleDragOverHandlers != null))
 			{
-				_DMSChartEvents_OLEDragOverEvent(sender, e);
+				oleDragOverHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnOLECompleteDrag(object sender, _DMSChartEvents_OLECompleteDragEvent e)
 		{
-			if((_DMSChartEvents_OLECompleteDragEvent != null))
+			if((oleCompleteDragHandlers != null))
 			{
-				_DMSChartEvents_OLECompleteDragEvent(sender, e);
+				oleCompleteDragHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnOLESetData(object sender, _DMSChartEvents_OLESetDataEvent e)
 		{
-			if((_DMSChartEvents_OLESetDataEvent != null))
+			if((oleSetDataHandlers != null))
 			{
-				_DMSChartEvents_OLESetDataEvent(sender, e);
+				oleSetDataHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnOLEGiveFeedback(object sender, _DMSChartEvents_OLEGiveFeedbackEvent e)
 		{
-			if((_DMSChartEvents_OLEGiveFeedbackEvent != null))
+			if((oleGiveFeedbackHandlers != null))
 			{
-				_DMSChartEvents_OLEGiveFeedbackEvent(sender, e);
+				oleGiveFeedbackHandlers(sender, e);
 			}
 		}
 		
 		internal void RaiseOnOLEStartDrag(object sender, _DMSChartEvents_OLEStartDragEvent e)
 		{
-			if((_DMSChartEvents_OLEStartDragEvent != null))
+			if((oleStartDragHandlers != null))
 			{
-				_DMSChartEvents_OLEStartDragEvent(sender, e);
+				oleStartDragHandlers(sender, e);
 			}
 		}
 
