@@ -73,31 +73,31 @@ namespace MSChart20Lib
 		/// Arguments pass straight through to the handler in the same order and are not checked or
 		/// converted.
 		/// </summary>
-		public void MouseUp(short a, short b, int c, int d)
+		public void MouseUp(short Button, short Shift, int X, int Y)
 		{
 			// With no handler attached the event is ignored. No exception is raised back to the
 			// chart.
 			if (m_MouseUpDelegate != null)
 			{
-				m_MouseUpDelegate(a, b, c, d);
+				m_MouseUpDelegate(Button, Shift, X, Y);
 				return;
 			}
 		}
 
-		public void MouseMove(short a, short b, int c, int d)
+		public void MouseMove(short Button, short Shift, int X, int Y)
 		{
 			if (m_MouseMoveDelegate != null)
 			{
-				m_MouseMoveDelegate(a, b, c, d);
+				m_MouseMoveDelegate(Button, Shift, X, Y);
 				return;
 			}
 		}
 
-		public void MouseDown(short a, short b, int c, int d)
+		public void MouseDown(short Button, short Shift, int X, int Y)
 		{
 			if (m_MouseDownDelegate != null)
 			{
-				m_MouseDownDelegate(a, b, c, d);
+				m_MouseDownDelegate(Button, Shift, X, Y);
 				return;
 			}
 		}
@@ -106,29 +106,29 @@ namespace MSChart20Lib
 		/// The key code is passed by ref, so a handler can change it and the chart receives the new
 		/// value. With no handler, the value goes back unchanged.
 		/// </summary>
-		public void KeyUp(ref short a, short b)
+		public void KeyUp(ref short KeyCode, short Shift)
 		{
 			if (m_KeyUpDelegate != null)
 			{
-				m_KeyUpDelegate(ref a, b);
+				m_KeyUpDelegate(ref KeyCode, Shift);
 				return;
 			}
 		}
 
-		public void KeyPress(ref short a)
+		public void KeyPress(ref short KeyAscii)
 		{
 			if (m_KeyPressDelegate != null)
 			{
-				m_KeyPressDelegate(ref a);
+				m_KeyPressDelegate(ref KeyAscii);
 				return;
 			}
 		}
 
-		public void KeyDown(ref short a, short b)
+		public void KeyDown(ref short KeyCode, short Shift)
 		{
 			if (m_KeyDownDelegate != null)
 			{
-				m_KeyDownDelegate(ref a, b);
+				m_KeyDownDelegate(ref KeyCode, Shift);
 				return;
 			}
 		}
@@ -167,110 +167,110 @@ namespace MSChart20Lib
 		/// All six arguments are ref. A handler may rewrite any of them, and the chart sees the
 		/// changed values after the call.
 		/// </summary>
-		public void DataUpdated(ref short a, ref short b, ref short c, ref short d, ref short e, ref short f)
+		public void DataUpdated(ref short Row, ref short Column, ref short labelRow, ref short labelColumn, ref short labelSetIndex, ref short updateFlags)
 		{
 			if (m_DataUpdatedDelegate != null)
 			{
-				m_DataUpdatedDelegate(ref a, ref b, ref c, ref d, ref e, ref f);
+				m_DataUpdatedDelegate(ref Row, ref Column, ref labelRow, ref labelColumn, ref labelSetIndex, ref updateFlags);
 				return;
 			}
 		}
 
-		public void TitleUpdated(ref short a)
+		public void TitleUpdated(ref short updateFlags)
 		{
 			if (m_TitleUpdatedDelegate != null)
 			{
-				m_TitleUpdatedDelegate(ref a);
+				m_TitleUpdatedDelegate(ref updateFlags);
 				return;
 			}
 		}
 
-		public void SeriesUpdated(ref short a, ref short b)
+		public void SeriesUpdated(ref short Series, ref short updateFlags)
 		{
 			if (m_SeriesUpdatedDelegate != null)
 			{
-				m_SeriesUpdatedDelegate(ref a, ref b);
+				m_SeriesUpdatedDelegate(ref Series, ref updateFlags);
 				return;
 			}
 		}
 
-		public void PointLabelUpdated(ref short a, ref short b, ref short c)
+		public void PointLabelUpdated(ref short Series, ref short DataPoint, ref short updateFlags)
 		{
 			if (m_PointLabelUpdatedDelegate != null)
 			{
-				m_PointLabelUpdatedDelegate(ref a, ref b, ref c);
+				m_PointLabelUpdatedDelegate(ref Series, ref DataPoint, ref updateFlags);
 				return;
 			}
 		}
 
-		public void PointUpdated(ref short a, ref short b, ref short c)
+		public void PointUpdated(ref short Series, ref short DataPoint, ref short updateFlags)
 		{
 			if (m_PointUpdatedDelegate != null)
 			{
-				m_PointUpdatedDelegate(ref a, ref b, ref c);
+				m_PointUpdatedDelegate(ref Series, ref DataPoint, ref updateFlags);
 				return;
 			}
 		}
 
-		public void PlotUpdated(ref short a)
+		public void PlotUpdated(ref short updateFlags)
 		{
 			if (m_PlotUpdatedDelegate != null)
 			{
-				m_PlotUpdatedDelegate(ref a);
+				m_PlotUpdatedDelegate(ref updateFlags);
 				return;
 			}
 		}
 
-		public void LegendUpdated(ref short a)
+		public void LegendUpdated(ref short updateFlags)
 		{
 			if (m_LegendUpdatedDelegate != null)
 			{
-				m_LegendUpdatedDelegate(ref a);
+				m_LegendUpdatedDelegate(ref updateFlags);
 				return;
 			}
 		}
 
-		public void FootnoteUpdated(ref short a)
+		public void FootnoteUpdated(ref short updateFlags)
 		{
 			if (m_FootnoteUpdatedDelegate != null)
 			{
-				m_FootnoteUpdatedDelegate(ref a);
+				m_FootnoteUpdatedDelegate(ref updateFlags);
 				return;
 			}
 		}
 
-		public void ChartUpdated(ref short a)
+		public void ChartUpdated(ref short updateFlags)
 		{
 			if (m_ChartUpdatedDelegate != null)
 			{
-				m_ChartUpdatedDelegate(ref a);
+				m_ChartUpdatedDelegate(ref updateFlags);
 				return;
 			}
 		}
 
-		public void AxisTitleUpdated(ref short a, ref short b, ref short c)
+		public void AxisTitleUpdated(ref short axisID, ref short AxisIndex, ref short updateFlags)
 		{
 			if (m_AxisTitleUpdatedDelegate != null)
 			{
-				m_AxisTitleUpdatedDelegate(ref a, ref b, ref c);
+				m_AxisTitleUpdatedDelegate(ref axisID, ref AxisIndex, ref updateFlags);
 				return;
 			}
 		}
 
-		public void AxisLabelUpdated(ref short a, ref short b, ref short c, ref short d, ref short e)
+		public void AxisLabelUpdated(ref short axisID, ref short AxisIndex, ref short labelSetIndex, ref short LabelIndex, ref short updateFlags)
 		{
 			if (m_AxisLabelUpdatedDelegate != null)
 			{
-				m_AxisLabelUpdatedDelegate(ref a, ref b, ref c, ref d, ref e);
+				m_AxisLabelUpdatedDelegate(ref axisID, ref AxisIndex, ref labelSetIndex, ref LabelIndex, ref updateFlags);
 				return;
 			}
 		}
 
-		public void AxisUpdated(ref short a, ref short b, ref short c)
+		public void AxisUpdated(ref short axisID, ref short AxisIndex, ref short updateFlags)
 		{
 			if (m_AxisUpdatedDelegate != null)
 			{
-				m_AxisUpdatedDelegate(ref a, ref b, ref c);
+				m_AxisUpdatedDelegate(ref axisID, ref AxisIndex, ref updateFlags);
 				return;
 			}
 		}
@@ -279,231 +279,231 @@ namespace MSChart20Lib
 		/// Activated and Selected methods share one shape: leading ref arguments the handler may
 		/// read and change, then one trailing argument that goes out to the handler.
 		/// </summary>
-		public void SeriesActivated(ref short a, ref short b, out short c)
+		public void SeriesActivated(ref short Series, ref short MouseFlags, out short Cancel)
 		{
 			if (m_SeriesActivatedDelegate != null)
 			{
 				// The last argument is out, as in the event interface and the delegate, so a
 				// handler must assign it; with no handler it goes back as 0, which lets the chart
 				// go ahead. The same applies to every Activated and Selected method below.
-				m_SeriesActivatedDelegate(ref a, ref b, out c);
+				m_SeriesActivatedDelegate(ref Series, ref MouseFlags, out Cancel);
 				return;
 			}
-			c = 0;
+			Cancel = 0;
 		}
 
-		public void PointLabelActivated(ref short a, ref short b, ref short c, out short d)
+		public void PointLabelActivated(ref short Series, ref short DataPoint, ref short MouseFlags, out short Cancel)
 		{
 			if (m_PointLabelActivatedDelegate != null)
 			{
-				m_PointLabelActivatedDelegate(ref a, ref b, ref c, out d);
+				m_PointLabelActivatedDelegate(ref Series, ref DataPoint, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void PointActivated(ref short a, ref short b, ref short c, out short d)
+		public void PointActivated(ref short Series, ref short DataPoint, ref short MouseFlags, out short Cancel)
 		{
 			if (m_PointActivatedDelegate != null)
 			{
-				m_PointActivatedDelegate(ref a, ref b, ref c, out d);
+				m_PointActivatedDelegate(ref Series, ref DataPoint, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void AxisTitleActivated(ref short a, ref short b, ref short c, out short d)
+		public void AxisTitleActivated(ref short axisID, ref short AxisIndex, ref short MouseFlags, out short Cancel)
 		{
 			if (m_AxisTitleActivatedDelegate != null)
 			{
-				m_AxisTitleActivatedDelegate(ref a, ref b, ref c, out d);
+				m_AxisTitleActivatedDelegate(ref axisID, ref AxisIndex, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void AxisLabelActivated(ref short a, ref short b, ref short c, ref short d, ref short e, out short f)
+		public void AxisLabelActivated(ref short axisID, ref short AxisIndex, ref short labelSetIndex, ref short LabelIndex, ref short MouseFlags, out short Cancel)
 		{
 			if (m_AxisLabelActivatedDelegate != null)
 			{
 				// Only the sixth argument is out. The first five are ref, so the handler may read
 				// them and also change them.
-				m_AxisLabelActivatedDelegate(ref a, ref b, ref c, ref d, ref e, out f);
+				m_AxisLabelActivatedDelegate(ref axisID, ref AxisIndex, ref labelSetIndex, ref LabelIndex, ref MouseFlags, out Cancel);
 				return;
 			}
-			f = 0;
+			Cancel = 0;
 		}
 
-		public void AxisActivated(ref short a, ref short b, ref short c, out short d)
+		public void AxisActivated(ref short axisID, ref short AxisIndex, ref short MouseFlags, out short Cancel)
 		{
 			if (m_AxisActivatedDelegate != null)
 			{
-				m_AxisActivatedDelegate(ref a, ref b, ref c, out d);
+				m_AxisActivatedDelegate(ref axisID, ref AxisIndex, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void PlotActivated(ref short a, out short b)
+		public void PlotActivated(ref short MouseFlags, out short Cancel)
 		{
 			if (m_PlotActivatedDelegate != null)
 			{
 				// The second argument goes out, so the value the chart sent is dropped and the
 				// handler's value is returned in its place.
-				m_PlotActivatedDelegate(ref a, out b);
+				m_PlotActivatedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void LegendActivated(ref short a, out short b)
+		public void LegendActivated(ref short MouseFlags, out short Cancel)
 		{
 			if (m_LegendActivatedDelegate != null)
 			{
-				m_LegendActivatedDelegate(ref a, out b);
+				m_LegendActivatedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void FootnoteActivated(ref short a, out short b)
+		public void FootnoteActivated(ref short MouseFlags, out short Cancel)
 		{
 			if (m_FootnoteActivatedDelegate != null)
 			{
-				m_FootnoteActivatedDelegate(ref a, out b);
+				m_FootnoteActivatedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void TitleActivated(ref short a, out short b)
+		public void TitleActivated(ref short MouseFlags, out short Cancel)
 		{
 			if (m_TitleActivatedDelegate != null)
 			{
-				m_TitleActivatedDelegate(ref a, out b);
+				m_TitleActivatedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void ChartActivated(ref short a, out short b)
+		public void ChartActivated(ref short MouseFlags, out short Cancel)
 		{
 			if (m_ChartActivatedDelegate != null)
 			{
-				m_ChartActivatedDelegate(ref a, out b);
+				m_ChartActivatedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void SeriesSelected(ref short a, ref short b, out short c)
+		public void SeriesSelected(ref short Series, ref short MouseFlags, out short Cancel)
 		{
 			if (m_SeriesSelectedDelegate != null)
 			{
-				m_SeriesSelectedDelegate(ref a, ref b, out c);
+				m_SeriesSelectedDelegate(ref Series, ref MouseFlags, out Cancel);
 				return;
 			}
-			c = 0;
+			Cancel = 0;
 		}
 
-		public void PointLabelSelected(ref short a, ref short b, ref short c, out short d)
+		public void PointLabelSelected(ref short Series, ref short DataPoint, ref short MouseFlags, out short Cancel)
 		{
 			if (m_PointLabelSelectedDelegate != null)
 			{
-				m_PointLabelSelectedDelegate(ref a, ref b, ref c, out d);
+				m_PointLabelSelectedDelegate(ref Series, ref DataPoint, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void PointSelected(ref short a, ref short b, ref short c, out short d)
+		public void PointSelected(ref short Series, ref short DataPoint, ref short MouseFlags, out short Cancel)
 		{
 			if (m_PointSelectedDelegate != null)
 			{
-				m_PointSelectedDelegate(ref a, ref b, ref c, out d);
+				m_PointSelectedDelegate(ref Series, ref DataPoint, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void AxisTitleSelected(ref short a, ref short b, ref short c, out short d)
+		public void AxisTitleSelected(ref short axisID, ref short AxisIndex, ref short MouseFlags, out short Cancel)
 		{
 			if (m_AxisTitleSelectedDelegate != null)
 			{
-				m_AxisTitleSelectedDelegate(ref a, ref b, ref c, out d);
+				m_AxisTitleSelectedDelegate(ref axisID, ref AxisIndex, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void AxisLabelSelected(ref short a, ref short b, ref short c, ref short d, ref short e, out short f)
+		public void AxisLabelSelected(ref short axisID, ref short AxisIndex, ref short labelSetIndex, ref short LabelIndex, ref short MouseFlags, out short Cancel)
 		{
 			if (m_AxisLabelSelectedDelegate != null)
 			{
-				m_AxisLabelSelectedDelegate(ref a, ref b, ref c, ref d, ref e, out f);
+				m_AxisLabelSelectedDelegate(ref axisID, ref AxisIndex, ref labelSetIndex, ref LabelIndex, ref MouseFlags, out Cancel);
 				return;
 			}
-			f = 0;
+			Cancel = 0;
 		}
 
-		public void AxisSelected(ref short a, ref short b, ref short c, out short d)
+		public void AxisSelected(ref short axisID, ref short AxisIndex, ref short MouseFlags, out short Cancel)
 		{
 			if (m_AxisSelectedDelegate != null)
 			{
-				m_AxisSelectedDelegate(ref a, ref b, ref c, out d);
+				m_AxisSelectedDelegate(ref axisID, ref AxisIndex, ref MouseFlags, out Cancel);
 				return;
 			}
-			d = 0;
+			Cancel = 0;
 		}
 
-		public void PlotSelected(ref short a, out short b)
+		public void PlotSelected(ref short MouseFlags, out short Cancel)
 		{
 			if (m_PlotSelectedDelegate != null)
 			{
-				m_PlotSelectedDelegate(ref a, out b);
+				m_PlotSelectedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void LegendSelected(ref short a, out short b)
+		public void LegendSelected(ref short MouseFlags, out short Cancel)
 		{
 			if (m_LegendSelectedDelegate != null)
 			{
-				m_LegendSelectedDelegate(ref a, out b);
+				m_LegendSelectedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void FootnoteSelected(ref short a, out short b)
+		public void FootnoteSelected(ref short MouseFlags, out short Cancel)
 		{
 			if (m_FootnoteSelectedDelegate != null)
 			{
-				m_FootnoteSelectedDelegate(ref a, out b);
+				m_FootnoteSelectedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void TitleSelected(ref short a, out short b)
+		public void TitleSelected(ref short MouseFlags, out short Cancel)
 		{
 			if (m_TitleSelectedDelegate != null)
 			{
-				m_TitleSelectedDelegate(ref a, out b);
+				m_TitleSelectedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
-		public void ChartSelected(ref short a, out short b)
+		public void ChartSelected(ref short MouseFlags, out short Cancel)
 		{
 			if (m_ChartSelectedDelegate != null)
 			{
-				m_ChartSelectedDelegate(ref a, out b);
+				m_ChartSelectedDelegate(ref MouseFlags, out Cancel);
 				return;
 			}
-			b = 0;
+			Cancel = 0;
 		}
 
 		/// <summary>
@@ -511,11 +511,11 @@ namespace MSChart20Lib
 		/// replace the object or the effect value seen by the chart. With no handler, all of them
 		/// come back as they arrived.
 		/// </summary>
-		public void OLEDragDrop(ref DataObject a, ref int b, ref short c, ref short d, ref float e, ref float f)
+		public void OLEDragDrop(ref DataObject Data, ref int Effect, ref short Button, ref short Shift, ref float X, ref float Y)
 		{
 			if (m_OLEDragDropDelegate != null)
 			{
-				m_OLEDragDropDelegate(ref a, ref b, ref c, ref d, ref e, ref f);
+				m_OLEDragDropDelegate(ref Data, ref Effect, ref Button, ref Shift, ref X, ref Y);
 				return;
 			}
 		}
@@ -523,29 +523,29 @@ namespace MSChart20Lib
 		/// <summary>
 		/// Same as OLEDragDrop, plus a seventh ref short that a handler can also change.
 		/// </summary>
-		public void OLEDragOver(ref DataObject a, ref int b, ref short c, ref short d, ref float e, ref float f, ref short g)
+		public void OLEDragOver(ref DataObject Data, ref int Effect, ref short Button, ref short Shift, ref float X, ref float Y, ref short State)
 		{
 			if (m_OLEDragOverDelegate != null)
 			{
-				m_OLEDragOverDelegate(ref a, ref b, ref c, ref d, ref e, ref f, ref g);
+				m_OLEDragOverDelegate(ref Data, ref Effect, ref Button, ref Shift, ref X, ref Y, ref State);
 				return;
 			}
 		}
 
-		public void OLECompleteDrag(ref int a)
+		public void OLECompleteDrag(ref int Effect)
 		{
 			if (m_OLECompleteDragDelegate != null)
 			{
-				m_OLECompleteDragDelegate(ref a);
+				m_OLECompleteDragDelegate(ref Effect);
 				return;
 			}
 		}
 
-		public void OLESetData(ref DataObject a, ref short b)
+		public void OLESetData(ref DataObject Data, ref short DataFormat)
 		{
 			if (m_OLESetDataDelegate != null)
 			{
-				m_OLESetDataDelegate(ref a, ref b);
+				m_OLESetDataDelegate(ref Data, ref DataFormat);
 				return;
 			}
 		}
@@ -554,20 +554,20 @@ namespace MSChart20Lib
 		/// Both the int and the bool are ref, so a handler can pass a changed value back to the
 		/// chart through either one.
 		/// </summary>
-		public void OLEGiveFeedback(ref int a, ref bool b)
+		public void OLEGiveFeedback(ref int Effect, ref bool DefaultCursors)
 		{
 			if (m_OLEGiveFeedbackDelegate != null)
 			{
-				m_OLEGiveFeedbackDelegate(ref a, ref b);
+				m_OLEGiveFeedbackDelegate(ref Effect, ref DefaultCursors);
 				return;
 			}
 		}
 
-		public void OLEStartDrag(ref DataObject a, ref int b)
+		public void OLEStartDrag(ref DataObject Data, ref int AllowedEffects)
 		{
 			if (m_OLEStartDragDelegate != null)
 			{
-				m_OLEStartDragDelegate(ref a, ref b);
+				m_OLEStartDragDelegate(ref Data, ref AllowedEffects);
 				return;
 			}
 		}
