@@ -28,12 +28,11 @@ namespace MSChart20Lib {
       UCOMIConnectionPoint pICP = null; 
       // Interface ID by which FindConnectionPoint selects the connection point; every sink helper
       // advised on it has to implement that interface.
-      Guid g = new Guid(0x3A2B370B, 0xBA0A, 0x11d1, 0xB1, 0x37, 0x00, 0x00, 0xF8, 0x75, 0x3F, 0x5D);
+      Guid eventsInterfaceId = new Guid(0x3A2B370B, 0xBA0A, 0x11d1, 0xB1, 0x37, 0x00, 0x00, 0xF8, 0x75, 0x3F, 0x5D);
       // A failing HRESULT surfaces here as an exception before any field is set. In that case
       // m_ConnectionPoint stays null and the next add tries Init again.
-      m_ConnectionPointContainer.FindConnectionPoint(ref g, out pICP); 
-      // The cast does not change the object, since the out parameter already has this type.
-      m_ConnectionPoint = (UCOMIConnectionPoint) pICP; m_aEventSinkHelpers = new ArrayList(); 
+      m_ConnectionPointContainer.FindConnectionPoint(ref eventsInterfaceId, out pICP); 
+      m_ConnectionPoint = pICP; m_aEventSinkHelpers = new ArrayList(); 
     } 
     /// <summary>
     /// Subscribes handler to MouseUp. Every add method below repeats these steps and differs only
