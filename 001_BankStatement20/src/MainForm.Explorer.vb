@@ -1,7 +1,7 @@
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
+#Region " Windows Form Designer generated code: in MainForm.vb and MainForm.Designer.vb "
 
 #End Region
 

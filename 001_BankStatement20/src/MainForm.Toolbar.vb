@@ -10,7 +10,7 @@ Imports System.ComponentModel
 Imports BankStatement2._0.Constants
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
+#Region " Windows Form Designer generated code: in MainForm.vb and MainForm.Designer.vb "
 #End Region
 #Region "toolbar click"
     ' Each button does what its menu item does; toolTrans's drop-down items have their own handlers
