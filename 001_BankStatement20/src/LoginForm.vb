@@ -37,13 +37,13 @@ Public Class LoginForm
     End Property
 
     ''' <summary>
-    ''' With bFlag True (File > Open) the user name is typed and the accounts fill in for it;
-    ''' with False the user is the one given.
+    ''' With bUserEditable True (File > Open) the user name is typed and the accounts fill in
+    ''' for it; with False the user is the one given.
     ''' </summary>
-    Public Sub init(ByVal frm As MainForm, ByVal strUser As String, ByVal strAcct As String, ByVal bFlag As Boolean)
+    Public Sub init(ByVal frm As MainForm, ByVal strUser As String, ByVal strAcct As String, ByVal bUserEditable As Boolean)
         m_MainFrm = frm
         textUser.Text = strUser
-        textUser.Enabled = bFlag
+        textUser.Enabled = bUserEditable
         cboAcct.Text = strAcct
     End Sub
 

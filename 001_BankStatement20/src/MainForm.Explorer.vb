@@ -190,9 +190,9 @@ Partial Public Class MainForm
         If Not m_loggedInUsers.contains(strUser.ToUpper) Then m_loggedInUsers.add(strUser.ToUpper)
     End Sub
 
-    Private Function openAcct(ByVal strUser As String, ByVal strAcct As String, ByVal bFlag As Boolean) As LoginForm
+    Private Function openAcct(ByVal strUser As String, ByVal strAcct As String, ByVal bUserEditable As Boolean) As LoginForm
         Dim frmLogin As New LoginForm
-        frmLogin.init(Me, strUser, strAcct, bFlag)
+        frmLogin.init(Me, strUser, strAcct, bUserEditable)
         frmLogin.ShowDialog()
         Return frmLogin
     End Function
