@@ -36,8 +36,7 @@ Public Class TransForm
     End Sub
 
     Public Sub init(ByVal objUser As clsUser, ByVal transList As TransactionList, Optional ByVal eTrans As TransType = TransType.eUnknown, Optional ByVal bEdit As Boolean = False, Optional ByVal trans As Transaction = Nothing, Optional ByVal bInsert As Boolean = False)
-        Dim sType As String, sName As String
-        sName = objUser.UserName
+        Dim sType As String
         m_transList = transList
         m_UserObject = objUser
         m_bEdit = bEdit
@@ -143,10 +142,10 @@ Public Class TransForm
     End Sub
 
     Private Sub buttAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttAdd.Click
-        Dim tmpTrans As Transaction, i As Integer
+        Dim newTrans As Transaction
         If Not validInput() Then Exit Sub
-        tmpTrans = New Transaction()
-        With tmpTrans
+        newTrans = New Transaction()
+        With newTrans
             .Amount = textAmt.Text
             .CheckNumber = textCheck.Text
             .TransactionType = ADT.Globals.stringToType(cboType.Text)
@@ -157,17 +156,16 @@ Public Class TransForm
         End With
         ' The row goes into lstTrans before the entry is added, so Items(m_addedTrans.size) is the
         ' new row. With 2 entries already held, the row is Items(2) and is labelled "3)".
-        i = m_addedTrans.size + 1
-        Me.lstTrans.Items.Add(i & ")")
-        Me.lstTrans.Items(m_addedTrans.size).SubItems.Add(tmpTrans.Amount)
-        Me.lstTrans.Items(m_addedTrans.size).SubItems.Add(tmpTrans.Description)
-        m_addedTrans.add(tmpTrans)
+        Me.lstTrans.Items.Add(m_addedTrans.size + 1 & ")")
+        Me.lstTrans.Items(m_addedTrans.size).SubItems.Add(newTrans.Amount)
+        Me.lstTrans.Items(m_addedTrans.size).SubItems.Add(newTrans.Description)
+        m_addedTrans.add(newTrans)
         buttAccept.Enabled = True
 
     End Sub
 
     Private Function validInput() As Boolean
-        Dim tmpTrans As Transaction, i As Integer, j As Integer
+        Dim trans As Transaction, i As Integer, j As Integer
 
         ' A type outside the list is tolerated only when editing the first transaction, whose type
         ' box init disables.
@@ -200,15 +198,15 @@ Public Class TransForm
                     ' number is unchanged, ignoring case, so the entry does not clash with itself.
                     ' Both compare case-insensitively against checks already in the account and
                     ' those added in this dialog.
-                    tmpTrans = m_transList.getTransaction(i)
-                    If tmpTrans.TransactionType = TransType.eCheck And tmpTrans.CheckNumber.ToUpper() = textCheck.Text.ToUpper() Then
+                    trans = m_transList.getTransaction(i)
+                    If trans.TransactionType = TransType.eCheck And trans.CheckNumber.ToUpper() = textCheck.Text.ToUpper() Then
                         showError("The check number entered has already been used in this account.")
                         Return False
                     End If
                 Next
                 For j = 0 To m_addedTrans.size - 1
-                    tmpTrans = m_addedTrans.getData(j)
-                    If tmpTrans.TransactionType = TransType.eCheck And tmpTrans.CheckNumber.ToUpper() = textCheck.Text.ToUpper Then
+                    trans = m_addedTrans.getData(j)
+                    If trans.TransactionType = TransType.eCheck And trans.CheckNumber.ToUpper() = textCheck.Text.ToUpper Then
                         showError("The check number entered has already been used in this account.")
                         Return False
                     End If
@@ -289,9 +287,9 @@ Public Class TransForm
     End Sub
 
     Private Sub buttDesc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttDesc.Click
-        Dim form2 As New DescForm
+        Dim frmDesc As New DescForm
 
-        With form2
+        With frmDesc
             .init(Me.m_UserObject)
             .ShowDialog()
             .Dispose()
