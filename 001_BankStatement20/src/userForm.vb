@@ -152,25 +152,25 @@ Public Class UserForm
     ''
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub buttRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttRemove.Click
-        Dim strData As String = lboUser.SelectedItem
+        Dim strUser As String = lboUser.SelectedItem
 
-        If strData Is Nothing Then Exit Sub
+        If strUser Is Nothing Then Exit Sub
 
         ' A new user added in this dialog is only dropped from the new-user list.
         Dim i As Integer, nNew As Integer = -1
         For i = 0 To m_NewUserList.size - 1
-            If CType(m_NewUserList.getData(i), NewUserObject).username = strData Then nNew = i
+            If CType(m_NewUserList.getData(i), NewUserObject).username = strUser Then nNew = i
         Next
 
-        If m_UserList.contains(strData) Then
-            m_UserList.remove(strData)
+        If m_UserList.contains(strUser) Then
+            m_UserList.remove(strUser)
         ElseIf nNew >= 0 Then
             m_NewUserList.remove(nNew)
         Else
-            m_RemoveUserList.add(strData)
+            m_RemoveUserList.add(strUser)
         End If
 
-        lboUser.Items.Remove(strData)
+        lboUser.Items.Remove(strUser)
     End Sub
 
     Private Sub lboUser_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lboUser.Click
@@ -243,7 +243,7 @@ Public Class UserForm
 
 
         'add NEW users
-        Dim nRegValue As clsUser
+        Dim objNewUser As clsUser
         For i = 0 To m_NewUserList.size - 1
             nuo = m_NewUserList.getData(i)
             user = nuo.username
@@ -256,17 +256,17 @@ Public Class UserForm
             End If
 
             'set default reg values for new user
-            nRegValue = New clsUser
-            With nRegValue
+            objNewUser = New clsUser
+            With objNewUser
                 .UserName = user
                 .setDefaultRegValues()
             End With
-            nRegValue = Nothing
+            objNewUser = Nothing
         Next
 
 
         'remove users
-        Dim nUser As clsUser
+        Dim objRemovedUser As clsUser
         For i = 0 To m_RemoveUserList.size - 1
             user = m_RemoveUserList.getData(i)
             sSQL = "DELETE FROM ID WHERE [TableID] = " & m_nTableID & " AND [UserName] = '" & sqlText(user) & "'"
@@ -279,10 +279,10 @@ Public Class UserForm
             sSQL = "SELECT * FROM ID WHERE [UserName] = '" & sqlText(user) & "'"
             dr = readQuery(sSQL)
             If noReader(dr) Then
-                nUser = New clsUser
-                nUser.UserName = user
-                nUser.removeUserKey()
-                nUser = Nothing
+                objRemovedUser = New clsUser
+                objRemovedUser.UserName = user
+                objRemovedUser.removeUserKey()
+                objRemovedUser = Nothing
             Else
                 dr.Close()
             End If
