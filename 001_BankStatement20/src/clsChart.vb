@@ -313,13 +313,13 @@ FUNC_EXIT:
 					'Count up the number of credits, debits, and descriptions for
 					'this type of transaction.  Assign credits, debits, and
 					'descriptions to new arrays.
-					Dim nTempC As Integer
+					Dim nCredits As Integer
 					' This chart always includes deposits and ignores NoShowList. Deposits add to
 					' the credits column and every other type adds to the debits column.
-					Dim nTempD As Integer
+					Dim nDebits As Integer
 					
-					nTempC = 0
-					nTempD = 0
+					nCredits = 0
+					nDebits = 0
 					
 					'Loop through transactions and count credits and debits
 					Select Case m_nDisplayOption
@@ -349,10 +349,10 @@ FUNC_EXIT:
 										' A new month gets its first amount in one column only;
 										' the other column keeps the 0 it was created with.
 										arrCredits.SetValue(cTrans.Amount, j)
-										nTempC = nTempC + 1
+										nCredits = nCredits + 1
 									Else
 										arrDebits.SetValue(cTrans.Amount, j)
-										nTempD = nTempD + 1
+										nDebits = nDebits + 1
 									End If
 									nCnt = nCnt + 1
 								Else
@@ -394,10 +394,10 @@ FUNC_EXIT:
 											arrDescription.SetValue(sDescription, nCnt)
 											If cTrans.TransactionType = Globals.TransType.eDeposit Then
 												arrCredits.SetValue(cTrans.Amount, j)
-												nTempC = nTempC + 1
+												nCredits = nCredits + 1
 											Else
 												arrDebits.SetValue(cTrans.Amount, j)
-												nTempD = nTempD + 1
+												nDebits = nDebits + 1
 											End If
 											nCnt = nCnt + 1
 										Else
