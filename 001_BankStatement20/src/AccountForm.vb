@@ -17,7 +17,7 @@ Public Class AccountForm
     Private Class UndoItem
         Public eAction As UndoAction
         Public nIndex As Integer
-        Public transAdded As LinkedList 'eAdd and eDelete: the transactions from nIndex on
+        Public transactions As LinkedList 'eAdd and eDelete: the transactions from nIndex on
         Public oldTrans As Transaction 'eEdit
         Public newTrans As Transaction
     End Class
@@ -235,9 +235,9 @@ Public Class AccountForm
 
     ''' <summary>
     ''' Opens TransForm. On Accept: in add mode every transaction gathered is added at the end,
-    ''' an edit puts the new transaction in place of trans, an insert puts it at n.
+    ''' an edit puts the new transaction in place of trans, an insert puts it at nIndex.
     ''' </summary>
-    Public Sub addTransaction(ByVal eType As TransType, ByVal trans As Transaction, ByVal bEdit As Boolean, ByVal bInsert As Boolean, ByVal n As Integer)
+    Public Sub addTransaction(ByVal eType As TransType, ByVal trans As Transaction, ByVal bEdit As Boolean, ByVal bInsert As Boolean, ByVal nIndex As Integer)
         Dim frmTrans As New TransForm
         Dim item As New UndoItem
         frmTrans.init(m_UserObject, m_TransList, eType, bEdit, trans, bInsert)
@@ -251,8 +251,8 @@ Public Class AccountForm
             item.newTrans = frmTrans.TransactionList.getData(0)
         Else
             item.eAction = UndoAction.eAdd
-            item.nIndex = IIf(bInsert, n, m_TransList.size)
-            item.transAdded = frmTrans.TransactionList
+            item.nIndex = IIf(bInsert, nIndex, m_TransList.size)
+            item.transactions = frmTrans.TransactionList
         End If
         frmTrans.Dispose()
         doAction(item)
@@ -264,8 +264,8 @@ Public Class AccountForm
         Dim item As New UndoItem
         item.eAction = UndoAction.eDelete
         item.nIndex = trans.TransactionListIndex
-        item.transAdded = New LinkedList
-        item.transAdded.add(trans)
+        item.transactions = New LinkedList
+        item.transactions.add(trans)
         doAction(item)
     End Sub
 
@@ -325,12 +325,12 @@ Public Class AccountForm
                     m_TransList.add(.nIndex - 1, trans)
                 Case Else
                     If (.eAction = UndoAction.eAdd) <> bUndo Then
-                        For i = 0 To .transAdded.size - 1
-                            trans = .transAdded.getData(i)
+                        For i = 0 To .transactions.size - 1
+                            trans = .transactions.getData(i)
                             m_TransList.add(.nIndex + i, trans)
                         Next
                     Else
-                        For i = 1 To .transAdded.size
+                        For i = 1 To .transactions.size
                             m_TransList.remove(.nIndex)
                         Next
                     End If
