@@ -7,7 +7,7 @@ Public Class DescForm
 
     Private m_userObj As clsUser
     ' By TransType; index 0 (eUnknown) is not used
-    Private m_DescLists(6) As LinkedList
+    Private m_DescLists(TransType.eTransfer) As LinkedList
 
     Public Sub New()
         MyBase.New()

@@ -35,7 +35,7 @@ Public Class PassChangeForm
             Exit Sub
         End If
         If textPasswd.Text <> textRePasswd.Text Then
-            MsgBox("Passwords do not match." & Chr(13) & "Please re-type both passwords.", MsgBoxStyle.Exclamation, "Password Mismatch")
+            MsgBox("Passwords do not match." & vbCr & "Please re-type both passwords.", MsgBoxStyle.Exclamation, "Password Mismatch")
             textPasswd.Clear()
             textRePasswd.Clear()
             Exit Sub
