@@ -52,13 +52,11 @@ namespace MSChart20Lib {
         // Each subscription gets its own sink and its own Advise, so three handlers mean three
         // separate connections. Only one delegate field is set on each helper.
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
         // Advise runs before the helper is stored, so if it throws, the list is left as it was and
         // no cookie is kept.
-        m_ConnectionPoint.Advise(helper, out cookie); 
         // The cookie is the only key Unadvise accepts for this sink, so it travels with the helper
         // until removal.
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_MouseUpDelegate = handler; 
         // The list keeps a reference to every advised helper and is where the remove methods find
         // its cookie.
@@ -123,9 +121,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_MouseMoveDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -165,9 +161,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_MouseDownDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -207,9 +201,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_KeyUpDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -249,9 +241,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_KeyPressDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -291,9 +281,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_KeyDownDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -333,9 +321,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_DblClickDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -375,9 +361,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_ClickDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -417,9 +401,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_DonePaintingDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -459,9 +441,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_DataUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -501,9 +481,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_TitleUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -544,9 +522,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_SeriesUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -587,9 +563,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PointLabelUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -629,9 +603,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PointUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -671,9 +643,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PlotUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -714,9 +684,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_LegendUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -757,9 +725,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_FootnoteUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -799,9 +765,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_ChartUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -842,9 +806,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisTitleUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -885,9 +847,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisLabelUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -927,9 +887,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisUpdatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -970,9 +928,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_SeriesActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1013,9 +969,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PointLabelActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1056,9 +1010,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PointActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1099,9 +1051,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisTitleActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1142,9 +1092,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisLabelActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1185,9 +1133,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1228,9 +1174,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PlotActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1271,9 +1215,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_LegendActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1314,9 +1256,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_FootnoteActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1357,9 +1297,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_TitleActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1400,9 +1338,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_ChartActivatedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1443,9 +1379,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_SeriesSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1486,9 +1420,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PointLabelSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1529,9 +1461,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PointSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1572,9 +1502,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisTitleSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1615,9 +1543,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisLabelSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1657,9 +1583,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_AxisSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1699,9 +1623,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_PlotSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1742,9 +1664,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_LegendSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1785,9 +1705,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_FootnoteSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1828,9 +1746,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_TitleSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1871,9 +1787,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_ChartSelectedDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1913,9 +1827,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_OLEDragDropDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1955,9 +1867,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_OLEDragOverDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -1998,9 +1908,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_OLECompleteDragDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -2040,9 +1948,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_OLESetDataDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -2083,9 +1989,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_OLEGiveFeedbackDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
@@ -2125,9 +2029,7 @@ namespace MSChart20Lib {
         if (m_ConnectionPoint == null) 
           Init(); 
         _DMSChartEvents_SinkHelper helper = new _DMSChartEvents_SinkHelper();
-        int cookie = 0; 
-        m_ConnectionPoint.Advise(helper, out cookie); 
-        helper.m_dwCookie = cookie; 
+        m_ConnectionPoint.Advise(helper, out helper.m_dwCookie); 
         helper.m_OLEStartDragDelegate = handler; 
         m_aEventSinkHelpers.Add(helper); 
       } finally { 
